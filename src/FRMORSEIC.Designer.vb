@@ -13,127 +13,127 @@ Partial Class FRMORSEIC
     Private components As System.ComponentModel.IContainer
 
     'Componenti.
-    Public WithEvents cmdAnnulla As SytaVan.SOLNONEXButton
-    Public WithEvents cmdOk As SytaVan.SOLNONEXButton
-    Public WithEvents pnRight As SytaVan.SOLNONEXPanel
-    Public WithEvents frData As SytaVan.SOLNONEXGroupBox
-    Public WithEvents frClienti As SytaVan.SOLNONEXGroupBox
-    Public WithEvents lbAlcliente As SytaVan.SOLNONEXLabel
-    Public WithEvents opAlcuniClienti As SytaVan.SOLNONEXRadioButton
-    Public WithEvents opTuttiClienti As SytaVan.SOLNONEXRadioButton
-    Public WithEvents ckConssoloasa As SytaVan.SOLNONEXCheckBox
-    Public WithEvents ckConf As SytaVan.SOLNONEXCheckBox
-    Public WithEvents edAlcliente As SytaVan.SOLNONEXTextBoxNum
-    Public WithEvents edDalcliente As SytaVan.SOLNONEXTextBoxNum
-    Public WithEvents frAgente As SytaVan.SOLNONEXGroupBox
-    Public WithEvents edCodcage As SytaVan.SOLNONEXTextBoxNum
-    Public WithEvents opAlcuniAgenti As SytaVan.SOLNONEXRadioButton
-    Public WithEvents opTuttiAgenti As SytaVan.SOLNONEXRadioButton
-    Public WithEvents edAlladata As SytaVan.SOLNONEXTextBoxData
-    Public WithEvents edDalladata As SytaVan.SOLNONEXTextBoxData
-    Public WithEvents lbAlladata As SytaVan.SOLNONEXLabel
-    Public WithEvents opAlcuneDate As SytaVan.SOLNONEXRadioButton
-    Public WithEvents opTutteDate As SytaVan.SOLNONEXRadioButton
-    Public WithEvents frTipoBolla As SytaVan.SOLNONEXGroupBox
-    Public WithEvents lbXx_Tipobf As SytaVan.SOLNONEXLabel
-    Public WithEvents edTipobf As SytaVan.SOLNONEXTextBoxNum
-    Public WithEvents opAlcuneBolle As SytaVan.SOLNONEXRadioButton
-    Public WithEvents opTutteBolle As SytaVan.SOLNONEXRadioButton
-    Public WithEvents frZona As SytaVan.SOLNONEXGroupBox
-    Public WithEvents lbXx_Codzona As SytaVan.SOLNONEXLabel
-    Public WithEvents edCodzona As SytaVan.SOLNONEXTextBoxNum
-    Public WithEvents opAlcuneZone As SytaVan.SOLNONEXRadioButton
-    Public WithEvents opTutteZone As SytaVan.SOLNONEXRadioButton
-    Public WithEvents SolnonexGroupBox1 As SytaVan.SOLNONEXGroupBox
-    Public WithEvents lbCommecaini As SytaVan.SOLNONEXLabel
-    Public WithEvents lbCommecafin As SytaVan.SOLNONEXLabel
-    Public WithEvents cmdSelCodart As SytaVan.SOLNONEXButton
-    Public WithEvents cmdSeleziona As SytaVan.SOLNONEXButton
-    Public WithEvents ckTutto As SytaVan.SOLNONEXCheckBox
-    Public WithEvents lbInfo As SytaVan.SOLNONEXLabel
-    Public WithEvents frPriorita As SytaVan.SOLNONEXGroupBox
-    Public WithEvents opPriorAffidab As SytaVan.SOLNONEXRadioButton
-    Public WithEvents opPriorNumero As SytaVan.SOLNONEXRadioButton
-    Public WithEvents opPriorCliente As SytaVan.SOLNONEXRadioButton
-    Public WithEvents opPriorData As SytaVan.SOLNONEXRadioButton
-    Public WithEvents frImpegni As SytaVan.SOLNONEXGroupBox
-    Public WithEvents opImp2 As SytaVan.SOLNONEXRadioButton
-    Public WithEvents opImp1 As SytaVan.SOLNONEXRadioButton
-    Public WithEvents opImp0 As SytaVan.SOLNONEXRadioButton
-    Public WithEvents lbCodmaga As SytaVan.SOLNONEXLabel
-    Public WithEvents edCodmaga As SytaVan.SOLNONEXTextBoxNum
-    Public WithEvents lbMaxnumord As SytaVan.SOLNONEXLabel
-    Public WithEvents edMaxnumord As SytaVan.SOLNONEXTextBoxNum
-    Public WithEvents lbADataCons As SytaVan.SOLNONEXLabel
-    Public WithEvents edADataCons As SytaVan.SOLNONEXTextBoxData
-    Public WithEvents edSerie As SytaVan.SOLNONEXTextBoxStr
-    Public WithEvents lbSerie As SytaVan.SOLNONEXLabel
-    Public WithEvents lbSerieLabel As SytaVan.SOLNONEXLabel
-    Public WithEvents edCommecafin As SytaVan.SOLNONEXTextBoxNum
-    Public WithEvents edCommecaini As SytaVan.SOLNONEXTextBoxNum
-    Public WithEvents lbXx_Codcage As SytaVan.SOLNONEXLabel
+    Public WithEvents cmdAnnulla As SytaVan.NTSButton
+    Public WithEvents cmdOk As SytaVan.NTSButton
+    Public WithEvents pnRight As SytaVan.NTSPanel
+    Public WithEvents frData As SytaVan.NTSGroupBox
+    Public WithEvents frClienti As SytaVan.NTSGroupBox
+    Public WithEvents lbAlcliente As SytaVan.NTSLabel
+    Public WithEvents opAlcuniClienti As SytaVan.NTSRadioButton
+    Public WithEvents opTuttiClienti As SytaVan.NTSRadioButton
+    Public WithEvents ckConssoloasa As SytaVan.NTSCheckBox
+    Public WithEvents ckConf As SytaVan.NTSCheckBox
+    Public WithEvents edAlcliente As SytaVan.NTSTextBoxNum
+    Public WithEvents edDalcliente As SytaVan.NTSTextBoxNum
+    Public WithEvents frAgente As SytaVan.NTSGroupBox
+    Public WithEvents edCodcage As SytaVan.NTSTextBoxNum
+    Public WithEvents opAlcuniAgenti As SytaVan.NTSRadioButton
+    Public WithEvents opTuttiAgenti As SytaVan.NTSRadioButton
+    Public WithEvents edAlladata As SytaVan.NTSTextBoxData
+    Public WithEvents edDalladata As SytaVan.NTSTextBoxData
+    Public WithEvents lbAlladata As SytaVan.NTSLabel
+    Public WithEvents opAlcuneDate As SytaVan.NTSRadioButton
+    Public WithEvents opTutteDate As SytaVan.NTSRadioButton
+    Public WithEvents frTipoBolla As SytaVan.NTSGroupBox
+    Public WithEvents lbXx_Tipobf As SytaVan.NTSLabel
+    Public WithEvents edTipobf As SytaVan.NTSTextBoxNum
+    Public WithEvents opAlcuneBolle As SytaVan.NTSRadioButton
+    Public WithEvents opTutteBolle As SytaVan.NTSRadioButton
+    Public WithEvents frZona As SytaVan.NTSGroupBox
+    Public WithEvents lbXx_Codzona As SytaVan.NTSLabel
+    Public WithEvents edCodzona As SytaVan.NTSTextBoxNum
+    Public WithEvents opAlcuneZone As SytaVan.NTSRadioButton
+    Public WithEvents opTutteZone As SytaVan.NTSRadioButton
+    Public WithEvents SolnonexGroupBox1 As SytaVan.NTSGroupBox
+    Public WithEvents lbCommecaini As SytaVan.NTSLabel
+    Public WithEvents lbCommecafin As SytaVan.NTSLabel
+    Public WithEvents cmdSelCodart As SytaVan.NTSButton
+    Public WithEvents cmdSeleziona As SytaVan.NTSButton
+    Public WithEvents ckTutto As SytaVan.NTSCheckBox
+    Public WithEvents lbInfo As SytaVan.NTSLabel
+    Public WithEvents frPriorita As SytaVan.NTSGroupBox
+    Public WithEvents opPriorAffidab As SytaVan.NTSRadioButton
+    Public WithEvents opPriorNumero As SytaVan.NTSRadioButton
+    Public WithEvents opPriorCliente As SytaVan.NTSRadioButton
+    Public WithEvents opPriorData As SytaVan.NTSRadioButton
+    Public WithEvents frImpegni As SytaVan.NTSGroupBox
+    Public WithEvents opImp2 As SytaVan.NTSRadioButton
+    Public WithEvents opImp1 As SytaVan.NTSRadioButton
+    Public WithEvents opImp0 As SytaVan.NTSRadioButton
+    Public WithEvents lbCodmaga As SytaVan.NTSLabel
+    Public WithEvents edCodmaga As SytaVan.NTSTextBoxNum
+    Public WithEvents lbMaxnumord As SytaVan.NTSLabel
+    Public WithEvents edMaxnumord As SytaVan.NTSTextBoxNum
+    Public WithEvents lbADataCons As SytaVan.NTSLabel
+    Public WithEvents edADataCons As SytaVan.NTSTextBoxData
+    Public WithEvents edSerie As SytaVan.NTSTextBoxStr
+    Public WithEvents lbSerie As SytaVan.NTSLabel
+    Public WithEvents lbSerieLabel As SytaVan.NTSLabel
+    Public WithEvents edCommecafin As SytaVan.NTSTextBoxNum
+    Public WithEvents edCommecaini As SytaVan.NTSTextBoxNum
+    Public WithEvents lbXx_Codcage As SytaVan.NTSLabel
 
     'Inizializzazione dei componenti sulla form.
     Public Overridable Sub InitializeComponent()
-        Me.cmdAnnulla = New SytaVan.SOLNONEXButton
-        Me.cmdOk = New SytaVan.SOLNONEXButton
-        Me.pnRight = New SytaVan.SOLNONEXPanel
-        Me.cmdSelCodart = New SytaVan.SOLNONEXButton
-        Me.cmdSeleziona = New SytaVan.SOLNONEXButton
-        Me.frAgente = New SytaVan.SOLNONEXGroupBox
-        Me.lbXx_Codcage = New SytaVan.SOLNONEXLabel
-        Me.edCodcage = New SytaVan.SOLNONEXTextBoxNum
-        Me.opAlcuniAgenti = New SytaVan.SOLNONEXRadioButton
-        Me.opTuttiAgenti = New SytaVan.SOLNONEXRadioButton
-        Me.frClienti = New SytaVan.SOLNONEXGroupBox
-        Me.edAlcliente = New SytaVan.SOLNONEXTextBoxNum
-        Me.edDalcliente = New SytaVan.SOLNONEXTextBoxNum
-        Me.lbAlcliente = New SytaVan.SOLNONEXLabel
-        Me.opAlcuniClienti = New SytaVan.SOLNONEXRadioButton
-        Me.opTuttiClienti = New SytaVan.SOLNONEXRadioButton
-        Me.frData = New SytaVan.SOLNONEXGroupBox
-        Me.edAlladata = New SytaVan.SOLNONEXTextBoxData
-        Me.edDalladata = New SytaVan.SOLNONEXTextBoxData
-        Me.lbAlladata = New SytaVan.SOLNONEXLabel
-        Me.opAlcuneDate = New SytaVan.SOLNONEXRadioButton
-        Me.opTutteDate = New SytaVan.SOLNONEXRadioButton
-        Me.ckConssoloasa = New SytaVan.SOLNONEXCheckBox
-        Me.ckConf = New SytaVan.SOLNONEXCheckBox
-        Me.frTipoBolla = New SytaVan.SOLNONEXGroupBox
-        Me.lbXx_Tipobf = New SytaVan.SOLNONEXLabel
-        Me.edTipobf = New SytaVan.SOLNONEXTextBoxNum
-        Me.opAlcuneBolle = New SytaVan.SOLNONEXRadioButton
-        Me.opTutteBolle = New SytaVan.SOLNONEXRadioButton
-        Me.frZona = New SytaVan.SOLNONEXGroupBox
-        Me.lbXx_Codzona = New SytaVan.SOLNONEXLabel
-        Me.edCodzona = New SytaVan.SOLNONEXTextBoxNum
-        Me.opAlcuneZone = New SytaVan.SOLNONEXRadioButton
-        Me.opTutteZone = New SytaVan.SOLNONEXRadioButton
-        Me.SolnonexGroupBox1 = New SytaVan.SOLNONEXGroupBox
-        Me.edCommecafin = New SytaVan.SOLNONEXTextBoxNum
-        Me.edCommecaini = New SytaVan.SOLNONEXTextBoxNum
-        Me.lbCommecaini = New SytaVan.SOLNONEXLabel
-        Me.lbCommecafin = New SytaVan.SOLNONEXLabel
-        Me.ckTutto = New SytaVan.SOLNONEXCheckBox
-        Me.lbInfo = New SytaVan.SOLNONEXLabel
-        Me.frPriorita = New SytaVan.SOLNONEXGroupBox
-        Me.opPriorAffidab = New SytaVan.SOLNONEXRadioButton
-        Me.opPriorNumero = New SytaVan.SOLNONEXRadioButton
-        Me.opPriorCliente = New SytaVan.SOLNONEXRadioButton
-        Me.opPriorData = New SytaVan.SOLNONEXRadioButton
-        Me.frImpegni = New SytaVan.SOLNONEXGroupBox
-        Me.opImp2 = New SytaVan.SOLNONEXRadioButton
-        Me.opImp1 = New SytaVan.SOLNONEXRadioButton
-        Me.opImp0 = New SytaVan.SOLNONEXRadioButton
-        Me.lbCodmaga = New SytaVan.SOLNONEXLabel
-        Me.edCodmaga = New SytaVan.SOLNONEXTextBoxNum
-        Me.lbMaxnumord = New SytaVan.SOLNONEXLabel
-        Me.edMaxnumord = New SytaVan.SOLNONEXTextBoxNum
-        Me.lbADataCons = New SytaVan.SOLNONEXLabel
-        Me.edADataCons = New SytaVan.SOLNONEXTextBoxData
-        Me.edSerie = New SytaVan.SOLNONEXTextBoxStr
-        Me.lbSerie = New SytaVan.SOLNONEXLabel
-        Me.lbSerieLabel = New SytaVan.SOLNONEXLabel
+        Me.cmdAnnulla = New SytaVan.NTSButton
+        Me.cmdOk = New SytaVan.NTSButton
+        Me.pnRight = New SytaVan.NTSPanel
+        Me.cmdSelCodart = New SytaVan.NTSButton
+        Me.cmdSeleziona = New SytaVan.NTSButton
+        Me.frAgente = New SytaVan.NTSGroupBox
+        Me.lbXx_Codcage = New SytaVan.NTSLabel
+        Me.edCodcage = New SytaVan.NTSTextBoxNum
+        Me.opAlcuniAgenti = New SytaVan.NTSRadioButton
+        Me.opTuttiAgenti = New SytaVan.NTSRadioButton
+        Me.frClienti = New SytaVan.NTSGroupBox
+        Me.edAlcliente = New SytaVan.NTSTextBoxNum
+        Me.edDalcliente = New SytaVan.NTSTextBoxNum
+        Me.lbAlcliente = New SytaVan.NTSLabel
+        Me.opAlcuniClienti = New SytaVan.NTSRadioButton
+        Me.opTuttiClienti = New SytaVan.NTSRadioButton
+        Me.frData = New SytaVan.NTSGroupBox
+        Me.edAlladata = New SytaVan.NTSTextBoxData
+        Me.edDalladata = New SytaVan.NTSTextBoxData
+        Me.lbAlladata = New SytaVan.NTSLabel
+        Me.opAlcuneDate = New SytaVan.NTSRadioButton
+        Me.opTutteDate = New SytaVan.NTSRadioButton
+        Me.ckConssoloasa = New SytaVan.NTSCheckBox
+        Me.ckConf = New SytaVan.NTSCheckBox
+        Me.frTipoBolla = New SytaVan.NTSGroupBox
+        Me.lbXx_Tipobf = New SytaVan.NTSLabel
+        Me.edTipobf = New SytaVan.NTSTextBoxNum
+        Me.opAlcuneBolle = New SytaVan.NTSRadioButton
+        Me.opTutteBolle = New SytaVan.NTSRadioButton
+        Me.frZona = New SytaVan.NTSGroupBox
+        Me.lbXx_Codzona = New SytaVan.NTSLabel
+        Me.edCodzona = New SytaVan.NTSTextBoxNum
+        Me.opAlcuneZone = New SytaVan.NTSRadioButton
+        Me.opTutteZone = New SytaVan.NTSRadioButton
+        Me.SolnonexGroupBox1 = New SytaVan.NTSGroupBox
+        Me.edCommecafin = New SytaVan.NTSTextBoxNum
+        Me.edCommecaini = New SytaVan.NTSTextBoxNum
+        Me.lbCommecaini = New SytaVan.NTSLabel
+        Me.lbCommecafin = New SytaVan.NTSLabel
+        Me.ckTutto = New SytaVan.NTSCheckBox
+        Me.lbInfo = New SytaVan.NTSLabel
+        Me.frPriorita = New SytaVan.NTSGroupBox
+        Me.opPriorAffidab = New SytaVan.NTSRadioButton
+        Me.opPriorNumero = New SytaVan.NTSRadioButton
+        Me.opPriorCliente = New SytaVan.NTSRadioButton
+        Me.opPriorData = New SytaVan.NTSRadioButton
+        Me.frImpegni = New SytaVan.NTSGroupBox
+        Me.opImp2 = New SytaVan.NTSRadioButton
+        Me.opImp1 = New SytaVan.NTSRadioButton
+        Me.opImp0 = New SytaVan.NTSRadioButton
+        Me.lbCodmaga = New SytaVan.NTSLabel
+        Me.edCodmaga = New SytaVan.NTSTextBoxNum
+        Me.lbMaxnumord = New SytaVan.NTSLabel
+        Me.edMaxnumord = New SytaVan.NTSTextBoxNum
+        Me.lbADataCons = New SytaVan.NTSLabel
+        Me.edADataCons = New SytaVan.NTSTextBoxData
+        Me.edSerie = New SytaVan.NTSTextBoxStr
+        Me.lbSerie = New SytaVan.NTSLabel
+        Me.lbSerieLabel = New SytaVan.NTSLabel
         CType(Me.dttSmartArt, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.pnRight, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.pnRight.SuspendLayout()
@@ -209,7 +209,7 @@ Partial Class FRMORSEIC
         Me.cmdAnnulla.ImageText = ""
         Me.cmdAnnulla.Location = New System.Drawing.Point(3, 32)
         Me.cmdAnnulla.Name = "cmdAnnulla"
-        Me.cmdAnnulla.SOLNONEXContextMenu = Nothing
+        Me.cmdAnnulla.NTSContextMenu = Nothing
         Me.cmdAnnulla.Size = New System.Drawing.Size(150, 22)
         Me.cmdAnnulla.TabIndex = 1
         Me.cmdAnnulla.Text = "&Annulla"
@@ -221,7 +221,7 @@ Partial Class FRMORSEIC
         Me.cmdOk.ImageText = ""
         Me.cmdOk.Location = New System.Drawing.Point(3, 3)
         Me.cmdOk.Name = "cmdOk"
-        Me.cmdOk.SOLNONEXContextMenu = Nothing
+        Me.cmdOk.NTSContextMenu = Nothing
         Me.cmdOk.Size = New System.Drawing.Size(150, 22)
         Me.cmdOk.TabIndex = 2
         Me.cmdOk.Text = "&Conferma"
@@ -239,7 +239,7 @@ Partial Class FRMORSEIC
         Me.pnRight.Cursor = System.Windows.Forms.Cursors.SizeNWSE
         Me.pnRight.Location = New System.Drawing.Point(501, 12)
         Me.pnRight.Name = "pnRight"
-        Me.pnRight.SOLNONEXActiveTrasparency = True
+        Me.pnRight.NTSActiveTrasparency = True
         Me.pnRight.Size = New System.Drawing.Size(159, 117)
         Me.pnRight.TabIndex = 10
         Me.pnRight.Text = "SolnonexPanel1"
@@ -251,7 +251,7 @@ Partial Class FRMORSEIC
         Me.cmdSelCodart.ImageText = ""
         Me.cmdSelCodart.Location = New System.Drawing.Point(3, 88)
         Me.cmdSelCodart.Name = "cmdSelCodart"
-        Me.cmdSelCodart.SOLNONEXContextMenu = Nothing
+        Me.cmdSelCodart.NTSContextMenu = Nothing
         Me.cmdSelCodart.Size = New System.Drawing.Size(150, 22)
         Me.cmdSelCodart.TabIndex = 4
         Me.cmdSelCodart.Text = "S&el. per articolo e procedi"
@@ -263,7 +263,7 @@ Partial Class FRMORSEIC
         Me.cmdSeleziona.ImageText = ""
         Me.cmdSeleziona.Location = New System.Drawing.Point(3, 60)
         Me.cmdSeleziona.Name = "cmdSeleziona"
-        Me.cmdSeleziona.SOLNONEXContextMenu = Nothing
+        Me.cmdSeleziona.NTSContextMenu = Nothing
         Me.cmdSeleziona.Size = New System.Drawing.Size(150, 22)
         Me.cmdSeleziona.TabIndex = 3
         Me.cmdSeleziona.Text = "Sel.per &N°ordine e procedi"
@@ -290,7 +290,7 @@ Partial Class FRMORSEIC
         Me.lbXx_Codcage.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
         Me.lbXx_Codcage.Location = New System.Drawing.Point(162, 48)
         Me.lbXx_Codcage.Name = "lbXx_Codcage"
-        Me.lbXx_Codcage.SOLNONEXDbField = ""
+        Me.lbXx_Codcage.NTSDbField = ""
         Me.lbXx_Codcage.Size = New System.Drawing.Size(153, 20)
         Me.lbXx_Codcage.TabIndex = 666
         Me.lbXx_Codcage.Tooltip = ""
@@ -302,10 +302,10 @@ Partial Class FRMORSEIC
         Me.edCodcage.Enabled = False
         Me.edCodcage.Location = New System.Drawing.Point(100, 48)
         Me.edCodcage.Name = "edCodcage"
-        Me.edCodcage.SOLNONEXDbField = ""
-        Me.edCodcage.SOLNONEXFormat = "0"
-        Me.edCodcage.SOLNONEXForzaVisZoom = False
-        Me.edCodcage.SOLNONEXOldValue = ""
+        Me.edCodcage.NTSDbField = ""
+        Me.edCodcage.NTSFormat = "0"
+        Me.edCodcage.NTSForzaVisZoom = False
+        Me.edCodcage.NTSOldValue = ""
         Me.edCodcage.Properties.Appearance.Options.UseTextOptions = True
         Me.edCodcage.Properties.Appearance.TextOptions.HAlignment = DevExpress.Utils.HorzAlignment.Far
         Me.edCodcage.Properties.AppearanceDisabled.ForeColor = System.Drawing.Color.Black
@@ -322,7 +322,7 @@ Partial Class FRMORSEIC
         Me.opAlcuniAgenti.Cursor = System.Windows.Forms.Cursors.Default
         Me.opAlcuniAgenti.Location = New System.Drawing.Point(5, 49)
         Me.opAlcuniAgenti.Name = "opAlcuniAgenti"
-        Me.opAlcuniAgenti.SOLNONEXCheckValue = "S"
+        Me.opAlcuniAgenti.NTSCheckValue = "S"
         Me.opAlcuniAgenti.Properties.Appearance.BackColor = System.Drawing.Color.Transparent
         Me.opAlcuniAgenti.Properties.Appearance.Options.UseBackColor = True
         Me.opAlcuniAgenti.Properties.AutoHeight = False
@@ -337,7 +337,7 @@ Partial Class FRMORSEIC
         Me.opTuttiAgenti.EditValue = True
         Me.opTuttiAgenti.Location = New System.Drawing.Point(5, 25)
         Me.opTuttiAgenti.Name = "opTuttiAgenti"
-        Me.opTuttiAgenti.SOLNONEXCheckValue = "S"
+        Me.opTuttiAgenti.NTSCheckValue = "S"
         Me.opTuttiAgenti.Properties.Appearance.BackColor = System.Drawing.Color.Transparent
         Me.opTuttiAgenti.Properties.Appearance.Options.UseBackColor = True
         Me.opTuttiAgenti.Properties.AutoHeight = False
@@ -369,10 +369,10 @@ Partial Class FRMORSEIC
         Me.edAlcliente.Enabled = False
         Me.edAlcliente.Location = New System.Drawing.Point(232, 48)
         Me.edAlcliente.Name = "edAlcliente"
-        Me.edAlcliente.SOLNONEXDbField = ""
-        Me.edAlcliente.SOLNONEXFormat = "0"
-        Me.edAlcliente.SOLNONEXForzaVisZoom = False
-        Me.edAlcliente.SOLNONEXOldValue = ""
+        Me.edAlcliente.NTSDbField = ""
+        Me.edAlcliente.NTSFormat = "0"
+        Me.edAlcliente.NTSForzaVisZoom = False
+        Me.edAlcliente.NTSOldValue = ""
         Me.edAlcliente.Properties.Appearance.Options.UseTextOptions = True
         Me.edAlcliente.Properties.Appearance.TextOptions.HAlignment = DevExpress.Utils.HorzAlignment.Far
         Me.edAlcliente.Properties.AppearanceDisabled.ForeColor = System.Drawing.Color.Black
@@ -390,10 +390,10 @@ Partial Class FRMORSEIC
         Me.edDalcliente.Enabled = False
         Me.edDalcliente.Location = New System.Drawing.Point(88, 48)
         Me.edDalcliente.Name = "edDalcliente"
-        Me.edDalcliente.SOLNONEXDbField = ""
-        Me.edDalcliente.SOLNONEXFormat = "0"
-        Me.edDalcliente.SOLNONEXForzaVisZoom = False
-        Me.edDalcliente.SOLNONEXOldValue = ""
+        Me.edDalcliente.NTSDbField = ""
+        Me.edDalcliente.NTSFormat = "0"
+        Me.edDalcliente.NTSForzaVisZoom = False
+        Me.edDalcliente.NTSOldValue = ""
         Me.edDalcliente.Properties.Appearance.Options.UseTextOptions = True
         Me.edDalcliente.Properties.Appearance.TextOptions.HAlignment = DevExpress.Utils.HorzAlignment.Far
         Me.edDalcliente.Properties.AppearanceDisabled.ForeColor = System.Drawing.Color.Black
@@ -412,7 +412,7 @@ Partial Class FRMORSEIC
         Me.lbAlcliente.Enabled = False
         Me.lbAlcliente.Location = New System.Drawing.Point(177, 51)
         Me.lbAlcliente.Name = "lbAlcliente"
-        Me.lbAlcliente.SOLNONEXDbField = ""
+        Me.lbAlcliente.NTSDbField = ""
         Me.lbAlcliente.Size = New System.Drawing.Size(49, 13)
         Me.lbAlcliente.TabIndex = 58
         Me.lbAlcliente.Text = "al cliente"
@@ -424,7 +424,7 @@ Partial Class FRMORSEIC
         Me.opAlcuniClienti.Cursor = System.Windows.Forms.Cursors.Default
         Me.opAlcuniClienti.Location = New System.Drawing.Point(5, 49)
         Me.opAlcuniClienti.Name = "opAlcuniClienti"
-        Me.opAlcuniClienti.SOLNONEXCheckValue = "S"
+        Me.opAlcuniClienti.NTSCheckValue = "S"
         Me.opAlcuniClienti.Properties.Appearance.BackColor = System.Drawing.Color.Transparent
         Me.opAlcuniClienti.Properties.Appearance.Options.UseBackColor = True
         Me.opAlcuniClienti.Properties.AutoHeight = False
@@ -439,7 +439,7 @@ Partial Class FRMORSEIC
         Me.opTuttiClienti.EditValue = True
         Me.opTuttiClienti.Location = New System.Drawing.Point(5, 25)
         Me.opTuttiClienti.Name = "opTuttiClienti"
-        Me.opTuttiClienti.SOLNONEXCheckValue = "S"
+        Me.opTuttiClienti.NTSCheckValue = "S"
         Me.opTuttiClienti.Properties.Appearance.BackColor = System.Drawing.Color.Transparent
         Me.opTuttiClienti.Properties.Appearance.Options.UseBackColor = True
         Me.opTuttiClienti.Properties.AutoHeight = False
@@ -471,9 +471,9 @@ Partial Class FRMORSEIC
         Me.edAlladata.Enabled = False
         Me.edAlladata.Location = New System.Drawing.Point(232, 44)
         Me.edAlladata.Name = "edAlladata"
-        Me.edAlladata.SOLNONEXDbField = ""
-        Me.edAlladata.SOLNONEXForzaVisZoom = False
-        Me.edAlladata.SOLNONEXOldValue = ""
+        Me.edAlladata.NTSDbField = ""
+        Me.edAlladata.NTSForzaVisZoom = False
+        Me.edAlladata.NTSOldValue = ""
         Me.edAlladata.Properties.AppearanceDisabled.ForeColor = System.Drawing.Color.Black
         Me.edAlladata.Properties.AppearanceDisabled.Options.UseForeColor = True
         Me.edAlladata.Properties.AutoHeight = False
@@ -489,9 +489,9 @@ Partial Class FRMORSEIC
         Me.edDalladata.Enabled = False
         Me.edDalladata.Location = New System.Drawing.Point(88, 43)
         Me.edDalladata.Name = "edDalladata"
-        Me.edDalladata.SOLNONEXDbField = ""
-        Me.edDalladata.SOLNONEXForzaVisZoom = False
-        Me.edDalladata.SOLNONEXOldValue = ""
+        Me.edDalladata.NTSDbField = ""
+        Me.edDalladata.NTSForzaVisZoom = False
+        Me.edDalladata.NTSOldValue = ""
         Me.edDalladata.Properties.AppearanceDisabled.ForeColor = System.Drawing.Color.Black
         Me.edDalladata.Properties.AppearanceDisabled.Options.UseForeColor = True
         Me.edDalladata.Properties.AutoHeight = False
@@ -508,7 +508,7 @@ Partial Class FRMORSEIC
         Me.lbAlladata.Enabled = False
         Me.lbAlladata.Location = New System.Drawing.Point(177, 46)
         Me.lbAlladata.Name = "lbAlladata"
-        Me.lbAlladata.SOLNONEXDbField = ""
+        Me.lbAlladata.NTSDbField = ""
         Me.lbAlladata.Size = New System.Drawing.Size(48, 13)
         Me.lbAlladata.TabIndex = 64
         Me.lbAlladata.Text = "alla data"
@@ -520,7 +520,7 @@ Partial Class FRMORSEIC
         Me.opAlcuneDate.Cursor = System.Windows.Forms.Cursors.Default
         Me.opAlcuneDate.Location = New System.Drawing.Point(5, 44)
         Me.opAlcuneDate.Name = "opAlcuneDate"
-        Me.opAlcuneDate.SOLNONEXCheckValue = "S"
+        Me.opAlcuneDate.NTSCheckValue = "S"
         Me.opAlcuneDate.Properties.Appearance.BackColor = System.Drawing.Color.Transparent
         Me.opAlcuneDate.Properties.Appearance.Options.UseBackColor = True
         Me.opAlcuneDate.Properties.AutoHeight = False
@@ -535,7 +535,7 @@ Partial Class FRMORSEIC
         Me.opTutteDate.EditValue = True
         Me.opTutteDate.Location = New System.Drawing.Point(5, 23)
         Me.opTutteDate.Name = "opTutteDate"
-        Me.opTutteDate.SOLNONEXCheckValue = "S"
+        Me.opTutteDate.NTSCheckValue = "S"
         Me.opTutteDate.Properties.Appearance.BackColor = System.Drawing.Color.Transparent
         Me.opTutteDate.Properties.Appearance.Options.UseBackColor = True
         Me.opTutteDate.Properties.AutoHeight = False
@@ -549,8 +549,8 @@ Partial Class FRMORSEIC
         Me.ckConssoloasa.Cursor = System.Windows.Forms.Cursors.Default
         Me.ckConssoloasa.Location = New System.Drawing.Point(297, 111)
         Me.ckConssoloasa.Name = "ckConssoloasa"
-        Me.ckConssoloasa.SOLNONEXCheckValue = "S"
-        Me.ckConssoloasa.SOLNONEXUnCheckValue = "N"
+        Me.ckConssoloasa.NTSCheckValue = "S"
+        Me.ckConssoloasa.NTSUnCheckValue = "N"
         Me.ckConssoloasa.Properties.Appearance.BackColor = System.Drawing.Color.Transparent
         Me.ckConssoloasa.Properties.Appearance.Options.UseBackColor = True
         Me.ckConssoloasa.Properties.AutoHeight = False
@@ -563,8 +563,8 @@ Partial Class FRMORSEIC
         Me.ckConf.Cursor = System.Windows.Forms.Cursors.Default
         Me.ckConf.Location = New System.Drawing.Point(297, 132)
         Me.ckConf.Name = "ckConf"
-        Me.ckConf.SOLNONEXCheckValue = "S"
-        Me.ckConf.SOLNONEXUnCheckValue = "N"
+        Me.ckConf.NTSCheckValue = "S"
+        Me.ckConf.NTSUnCheckValue = "N"
         Me.ckConf.Properties.Appearance.BackColor = System.Drawing.Color.Transparent
         Me.ckConf.Properties.Appearance.Options.UseBackColor = True
         Me.ckConf.Properties.AutoHeight = False
@@ -594,7 +594,7 @@ Partial Class FRMORSEIC
         Me.lbXx_Tipobf.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
         Me.lbXx_Tipobf.Location = New System.Drawing.Point(162, 48)
         Me.lbXx_Tipobf.Name = "lbXx_Tipobf"
-        Me.lbXx_Tipobf.SOLNONEXDbField = ""
+        Me.lbXx_Tipobf.NTSDbField = ""
         Me.lbXx_Tipobf.Size = New System.Drawing.Size(153, 20)
         Me.lbXx_Tipobf.TabIndex = 666
         Me.lbXx_Tipobf.Tooltip = ""
@@ -606,10 +606,10 @@ Partial Class FRMORSEIC
         Me.edTipobf.Enabled = False
         Me.edTipobf.Location = New System.Drawing.Point(100, 48)
         Me.edTipobf.Name = "edTipobf"
-        Me.edTipobf.SOLNONEXDbField = ""
-        Me.edTipobf.SOLNONEXFormat = "0"
-        Me.edTipobf.SOLNONEXForzaVisZoom = False
-        Me.edTipobf.SOLNONEXOldValue = ""
+        Me.edTipobf.NTSDbField = ""
+        Me.edTipobf.NTSFormat = "0"
+        Me.edTipobf.NTSForzaVisZoom = False
+        Me.edTipobf.NTSOldValue = ""
         Me.edTipobf.Properties.Appearance.Options.UseTextOptions = True
         Me.edTipobf.Properties.Appearance.TextOptions.HAlignment = DevExpress.Utils.HorzAlignment.Far
         Me.edTipobf.Properties.AppearanceDisabled.ForeColor = System.Drawing.Color.Black
@@ -626,7 +626,7 @@ Partial Class FRMORSEIC
         Me.opAlcuneBolle.Cursor = System.Windows.Forms.Cursors.Default
         Me.opAlcuneBolle.Location = New System.Drawing.Point(5, 49)
         Me.opAlcuneBolle.Name = "opAlcuneBolle"
-        Me.opAlcuneBolle.SOLNONEXCheckValue = "S"
+        Me.opAlcuneBolle.NTSCheckValue = "S"
         Me.opAlcuneBolle.Properties.Appearance.BackColor = System.Drawing.Color.Transparent
         Me.opAlcuneBolle.Properties.Appearance.Options.UseBackColor = True
         Me.opAlcuneBolle.Properties.AutoHeight = False
@@ -641,7 +641,7 @@ Partial Class FRMORSEIC
         Me.opTutteBolle.EditValue = True
         Me.opTutteBolle.Location = New System.Drawing.Point(5, 25)
         Me.opTutteBolle.Name = "opTutteBolle"
-        Me.opTutteBolle.SOLNONEXCheckValue = "S"
+        Me.opTutteBolle.NTSCheckValue = "S"
         Me.opTutteBolle.Properties.Appearance.BackColor = System.Drawing.Color.Transparent
         Me.opTutteBolle.Properties.Appearance.Options.UseBackColor = True
         Me.opTutteBolle.Properties.AutoHeight = False
@@ -672,7 +672,7 @@ Partial Class FRMORSEIC
         Me.lbXx_Codzona.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
         Me.lbXx_Codzona.Location = New System.Drawing.Point(162, 48)
         Me.lbXx_Codzona.Name = "lbXx_Codzona"
-        Me.lbXx_Codzona.SOLNONEXDbField = ""
+        Me.lbXx_Codzona.NTSDbField = ""
         Me.lbXx_Codzona.Size = New System.Drawing.Size(153, 20)
         Me.lbXx_Codzona.TabIndex = 666
         Me.lbXx_Codzona.Tooltip = ""
@@ -684,10 +684,10 @@ Partial Class FRMORSEIC
         Me.edCodzona.Enabled = False
         Me.edCodzona.Location = New System.Drawing.Point(100, 48)
         Me.edCodzona.Name = "edCodzona"
-        Me.edCodzona.SOLNONEXDbField = ""
-        Me.edCodzona.SOLNONEXFormat = "0"
-        Me.edCodzona.SOLNONEXForzaVisZoom = False
-        Me.edCodzona.SOLNONEXOldValue = ""
+        Me.edCodzona.NTSDbField = ""
+        Me.edCodzona.NTSFormat = "0"
+        Me.edCodzona.NTSForzaVisZoom = False
+        Me.edCodzona.NTSOldValue = ""
         Me.edCodzona.Properties.Appearance.Options.UseTextOptions = True
         Me.edCodzona.Properties.Appearance.TextOptions.HAlignment = DevExpress.Utils.HorzAlignment.Far
         Me.edCodzona.Properties.AppearanceDisabled.ForeColor = System.Drawing.Color.Black
@@ -704,7 +704,7 @@ Partial Class FRMORSEIC
         Me.opAlcuneZone.Cursor = System.Windows.Forms.Cursors.Default
         Me.opAlcuneZone.Location = New System.Drawing.Point(5, 49)
         Me.opAlcuneZone.Name = "opAlcuneZone"
-        Me.opAlcuneZone.SOLNONEXCheckValue = "S"
+        Me.opAlcuneZone.NTSCheckValue = "S"
         Me.opAlcuneZone.Properties.Appearance.BackColor = System.Drawing.Color.Transparent
         Me.opAlcuneZone.Properties.Appearance.Options.UseBackColor = True
         Me.opAlcuneZone.Properties.AutoHeight = False
@@ -719,7 +719,7 @@ Partial Class FRMORSEIC
         Me.opTutteZone.EditValue = True
         Me.opTutteZone.Location = New System.Drawing.Point(5, 25)
         Me.opTutteZone.Name = "opTutteZone"
-        Me.opTutteZone.SOLNONEXCheckValue = "S"
+        Me.opTutteZone.NTSCheckValue = "S"
         Me.opTutteZone.Properties.Appearance.BackColor = System.Drawing.Color.Transparent
         Me.opTutteZone.Properties.Appearance.Options.UseBackColor = True
         Me.opTutteZone.Properties.AutoHeight = False
@@ -749,10 +749,10 @@ Partial Class FRMORSEIC
         Me.edCommecafin.Cursor = System.Windows.Forms.Cursors.Default
         Me.edCommecafin.Location = New System.Drawing.Point(233, 36)
         Me.edCommecafin.Name = "edCommecafin"
-        Me.edCommecafin.SOLNONEXDbField = ""
-        Me.edCommecafin.SOLNONEXFormat = "0"
-        Me.edCommecafin.SOLNONEXForzaVisZoom = False
-        Me.edCommecafin.SOLNONEXOldValue = ""
+        Me.edCommecafin.NTSDbField = ""
+        Me.edCommecafin.NTSFormat = "0"
+        Me.edCommecafin.NTSForzaVisZoom = False
+        Me.edCommecafin.NTSOldValue = ""
         Me.edCommecafin.Properties.Appearance.Options.UseTextOptions = True
         Me.edCommecafin.Properties.Appearance.TextOptions.HAlignment = DevExpress.Utils.HorzAlignment.Far
         Me.edCommecafin.Properties.AppearanceDisabled.ForeColor = System.Drawing.Color.Black
@@ -769,10 +769,10 @@ Partial Class FRMORSEIC
         Me.edCommecaini.Cursor = System.Windows.Forms.Cursors.Default
         Me.edCommecaini.Location = New System.Drawing.Point(77, 36)
         Me.edCommecaini.Name = "edCommecaini"
-        Me.edCommecaini.SOLNONEXDbField = ""
-        Me.edCommecaini.SOLNONEXFormat = "0"
-        Me.edCommecaini.SOLNONEXForzaVisZoom = False
-        Me.edCommecaini.SOLNONEXOldValue = ""
+        Me.edCommecaini.NTSDbField = ""
+        Me.edCommecaini.NTSFormat = "0"
+        Me.edCommecaini.NTSForzaVisZoom = False
+        Me.edCommecaini.NTSOldValue = ""
         Me.edCommecaini.Properties.Appearance.Options.UseTextOptions = True
         Me.edCommecaini.Properties.Appearance.TextOptions.HAlignment = DevExpress.Utils.HorzAlignment.Far
         Me.edCommecaini.Properties.AppearanceDisabled.ForeColor = System.Drawing.Color.Black
@@ -790,7 +790,7 @@ Partial Class FRMORSEIC
         Me.lbCommecaini.BackColor = System.Drawing.Color.Transparent
         Me.lbCommecaini.Location = New System.Drawing.Point(4, 39)
         Me.lbCommecaini.Name = "lbCommecaini"
-        Me.lbCommecaini.SOLNONEXDbField = ""
+        Me.lbCommecaini.NTSDbField = ""
         Me.lbCommecaini.Size = New System.Drawing.Size(72, 13)
         Me.lbCommecaini.TabIndex = 69
         Me.lbCommecaini.Text = "Da commessa"
@@ -803,7 +803,7 @@ Partial Class FRMORSEIC
         Me.lbCommecafin.BackColor = System.Drawing.Color.Transparent
         Me.lbCommecafin.Location = New System.Drawing.Point(166, 39)
         Me.lbCommecafin.Name = "lbCommecafin"
-        Me.lbCommecafin.SOLNONEXDbField = ""
+        Me.lbCommecafin.NTSDbField = ""
         Me.lbCommecafin.Size = New System.Drawing.Size(65, 13)
         Me.lbCommecafin.TabIndex = 64
         Me.lbCommecafin.Text = "a commessa"
@@ -815,8 +815,8 @@ Partial Class FRMORSEIC
         Me.ckTutto.Cursor = System.Windows.Forms.Cursors.Default
         Me.ckTutto.Location = New System.Drawing.Point(297, 91)
         Me.ckTutto.Name = "ckTutto"
-        Me.ckTutto.SOLNONEXCheckValue = "S"
-        Me.ckTutto.SOLNONEXUnCheckValue = "N"
+        Me.ckTutto.NTSCheckValue = "S"
+        Me.ckTutto.NTSUnCheckValue = "N"
         Me.ckTutto.Properties.Appearance.BackColor = System.Drawing.Color.Transparent
         Me.ckTutto.Properties.Appearance.Options.UseBackColor = True
         Me.ckTutto.Properties.AutoHeight = False
@@ -830,7 +830,7 @@ Partial Class FRMORSEIC
         Me.lbInfo.Font = New System.Drawing.Font("Tahoma", 8.25!, System.Drawing.FontStyle.Bold)
         Me.lbInfo.Location = New System.Drawing.Point(12, 403)
         Me.lbInfo.Name = "lbInfo"
-        Me.lbInfo.SOLNONEXDbField = ""
+        Me.lbInfo.NTSDbField = ""
         Me.lbInfo.Size = New System.Drawing.Size(651, 32)
         Me.lbInfo.TabIndex = 68
         Me.lbInfo.Text = "Saranno trattati solo gli Impegni non bloccati e/o sospesi intestati a soggetti no" & _
@@ -859,7 +859,7 @@ Partial Class FRMORSEIC
         Me.opPriorAffidab.Cursor = System.Windows.Forms.Cursors.Default
         Me.opPriorAffidab.Location = New System.Drawing.Point(5, 85)
         Me.opPriorAffidab.Name = "opPriorAffidab"
-        Me.opPriorAffidab.SOLNONEXCheckValue = "S"
+        Me.opPriorAffidab.NTSCheckValue = "S"
         Me.opPriorAffidab.Properties.Appearance.BackColor = System.Drawing.Color.Transparent
         Me.opPriorAffidab.Properties.Appearance.Options.UseBackColor = True
         Me.opPriorAffidab.Properties.AutoHeight = False
@@ -873,7 +873,7 @@ Partial Class FRMORSEIC
         Me.opPriorNumero.Cursor = System.Windows.Forms.Cursors.Default
         Me.opPriorNumero.Location = New System.Drawing.Point(5, 65)
         Me.opPriorNumero.Name = "opPriorNumero"
-        Me.opPriorNumero.SOLNONEXCheckValue = "S"
+        Me.opPriorNumero.NTSCheckValue = "S"
         Me.opPriorNumero.Properties.Appearance.BackColor = System.Drawing.Color.Transparent
         Me.opPriorNumero.Properties.Appearance.Options.UseBackColor = True
         Me.opPriorNumero.Properties.AutoHeight = False
@@ -887,7 +887,7 @@ Partial Class FRMORSEIC
         Me.opPriorCliente.Cursor = System.Windows.Forms.Cursors.Default
         Me.opPriorCliente.Location = New System.Drawing.Point(5, 45)
         Me.opPriorCliente.Name = "opPriorCliente"
-        Me.opPriorCliente.SOLNONEXCheckValue = "S"
+        Me.opPriorCliente.NTSCheckValue = "S"
         Me.opPriorCliente.Properties.Appearance.BackColor = System.Drawing.Color.Transparent
         Me.opPriorCliente.Properties.Appearance.Options.UseBackColor = True
         Me.opPriorCliente.Properties.AutoHeight = False
@@ -902,7 +902,7 @@ Partial Class FRMORSEIC
         Me.opPriorData.EditValue = True
         Me.opPriorData.Location = New System.Drawing.Point(5, 25)
         Me.opPriorData.Name = "opPriorData"
-        Me.opPriorData.SOLNONEXCheckValue = "S"
+        Me.opPriorData.NTSCheckValue = "S"
         Me.opPriorData.Properties.Appearance.BackColor = System.Drawing.Color.Transparent
         Me.opPriorData.Properties.Appearance.Options.UseBackColor = True
         Me.opPriorData.Properties.AutoHeight = False
@@ -931,7 +931,7 @@ Partial Class FRMORSEIC
         Me.opImp2.Cursor = System.Windows.Forms.Cursors.Default
         Me.opImp2.Location = New System.Drawing.Point(5, 65)
         Me.opImp2.Name = "opImp2"
-        Me.opImp2.SOLNONEXCheckValue = "S"
+        Me.opImp2.NTSCheckValue = "S"
         Me.opImp2.Properties.Appearance.BackColor = System.Drawing.Color.Transparent
         Me.opImp2.Properties.Appearance.Options.UseBackColor = True
         Me.opImp2.Properties.AutoHeight = False
@@ -945,7 +945,7 @@ Partial Class FRMORSEIC
         Me.opImp1.Cursor = System.Windows.Forms.Cursors.Default
         Me.opImp1.Location = New System.Drawing.Point(5, 45)
         Me.opImp1.Name = "opImp1"
-        Me.opImp1.SOLNONEXCheckValue = "S"
+        Me.opImp1.NTSCheckValue = "S"
         Me.opImp1.Properties.Appearance.BackColor = System.Drawing.Color.Transparent
         Me.opImp1.Properties.Appearance.Options.UseBackColor = True
         Me.opImp1.Properties.AutoHeight = False
@@ -960,7 +960,7 @@ Partial Class FRMORSEIC
         Me.opImp0.EditValue = True
         Me.opImp0.Location = New System.Drawing.Point(5, 25)
         Me.opImp0.Name = "opImp0"
-        Me.opImp0.SOLNONEXCheckValue = "S"
+        Me.opImp0.NTSCheckValue = "S"
         Me.opImp0.Properties.Appearance.BackColor = System.Drawing.Color.Transparent
         Me.opImp0.Properties.Appearance.Options.UseBackColor = True
         Me.opImp0.Properties.AutoHeight = False
@@ -976,7 +976,7 @@ Partial Class FRMORSEIC
         Me.lbCodmaga.Font = New System.Drawing.Font("Tahoma", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.lbCodmaga.Location = New System.Drawing.Point(294, 15)
         Me.lbCodmaga.Name = "lbCodmaga"
-        Me.lbCodmaga.SOLNONEXDbField = ""
+        Me.lbCodmaga.NTSDbField = ""
         Me.lbCodmaga.Size = New System.Drawing.Size(92, 13)
         Me.lbCodmaga.TabIndex = 72
         Me.lbCodmaga.Text = "Magazzino riga"
@@ -988,10 +988,10 @@ Partial Class FRMORSEIC
         Me.edCodmaga.Cursor = System.Windows.Forms.Cursors.Default
         Me.edCodmaga.Location = New System.Drawing.Point(412, 12)
         Me.edCodmaga.Name = "edCodmaga"
-        Me.edCodmaga.SOLNONEXDbField = ""
-        Me.edCodmaga.SOLNONEXFormat = "0"
-        Me.edCodmaga.SOLNONEXForzaVisZoom = False
-        Me.edCodmaga.SOLNONEXOldValue = ""
+        Me.edCodmaga.NTSDbField = ""
+        Me.edCodmaga.NTSFormat = "0"
+        Me.edCodmaga.NTSForzaVisZoom = False
+        Me.edCodmaga.NTSOldValue = ""
         Me.edCodmaga.Properties.Appearance.Options.UseTextOptions = True
         Me.edCodmaga.Properties.Appearance.TextOptions.HAlignment = DevExpress.Utils.HorzAlignment.Far
         Me.edCodmaga.Properties.AppearanceDisabled.ForeColor = System.Drawing.Color.Black
@@ -1009,7 +1009,7 @@ Partial Class FRMORSEIC
         Me.lbMaxnumord.BackColor = System.Drawing.Color.Transparent
         Me.lbMaxnumord.Location = New System.Drawing.Point(294, 68)
         Me.lbMaxnumord.Name = "lbMaxnumord"
-        Me.lbMaxnumord.SOLNONEXDbField = ""
+        Me.lbMaxnumord.NTSDbField = ""
         Me.lbMaxnumord.Size = New System.Drawing.Size(117, 13)
         Me.lbMaxnumord.TabIndex = 74
         Me.lbMaxnumord.Text = "Consid. max num.ord.:"
@@ -1021,10 +1021,10 @@ Partial Class FRMORSEIC
         Me.edMaxnumord.Cursor = System.Windows.Forms.Cursors.Default
         Me.edMaxnumord.Location = New System.Drawing.Point(412, 65)
         Me.edMaxnumord.Name = "edMaxnumord"
-        Me.edMaxnumord.SOLNONEXDbField = ""
-        Me.edMaxnumord.SOLNONEXFormat = "0"
-        Me.edMaxnumord.SOLNONEXForzaVisZoom = False
-        Me.edMaxnumord.SOLNONEXOldValue = ""
+        Me.edMaxnumord.NTSDbField = ""
+        Me.edMaxnumord.NTSFormat = "0"
+        Me.edMaxnumord.NTSForzaVisZoom = False
+        Me.edMaxnumord.NTSOldValue = ""
         Me.edMaxnumord.Properties.Appearance.Options.UseTextOptions = True
         Me.edMaxnumord.Properties.Appearance.TextOptions.HAlignment = DevExpress.Utils.HorzAlignment.Far
         Me.edMaxnumord.Properties.AppearanceDisabled.ForeColor = System.Drawing.Color.Black
@@ -1043,7 +1043,7 @@ Partial Class FRMORSEIC
         Me.lbADataCons.Font = New System.Drawing.Font("Tahoma", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.lbADataCons.Location = New System.Drawing.Point(294, 41)
         Me.lbADataCons.Name = "lbADataCons"
-        Me.lbADataCons.SOLNONEXDbField = ""
+        Me.lbADataCons.NTSDbField = ""
         Me.lbADataCons.Size = New System.Drawing.Size(101, 13)
         Me.lbADataCons.TabIndex = 75
         Me.lbADataCons.Text = "Fino a data cons."
@@ -1055,9 +1055,9 @@ Partial Class FRMORSEIC
         Me.edADataCons.Cursor = System.Windows.Forms.Cursors.Default
         Me.edADataCons.Location = New System.Drawing.Point(412, 39)
         Me.edADataCons.Name = "edADataCons"
-        Me.edADataCons.SOLNONEXDbField = ""
-        Me.edADataCons.SOLNONEXForzaVisZoom = False
-        Me.edADataCons.SOLNONEXOldValue = ""
+        Me.edADataCons.NTSDbField = ""
+        Me.edADataCons.NTSForzaVisZoom = False
+        Me.edADataCons.NTSOldValue = ""
         Me.edADataCons.Properties.AppearanceDisabled.ForeColor = System.Drawing.Color.Black
         Me.edADataCons.Properties.AppearanceDisabled.Options.UseForeColor = True
         Me.edADataCons.Properties.AutoHeight = False
@@ -1072,9 +1072,9 @@ Partial Class FRMORSEIC
         Me.edSerie.Cursor = System.Windows.Forms.Cursors.Default
         Me.edSerie.Location = New System.Drawing.Point(94, 127)
         Me.edSerie.Name = "edSerie"
-        Me.edSerie.SOLNONEXDbField = ""
-        Me.edSerie.SOLNONEXForzaVisZoom = False
-        Me.edSerie.SOLNONEXOldValue = ""
+        Me.edSerie.NTSDbField = ""
+        Me.edSerie.NTSForzaVisZoom = False
+        Me.edSerie.NTSOldValue = ""
         Me.edSerie.Properties.AppearanceDisabled.ForeColor = System.Drawing.Color.Black
         Me.edSerie.Properties.AppearanceDisabled.Options.UseForeColor = True
         Me.edSerie.Properties.AutoHeight = False
@@ -1090,7 +1090,7 @@ Partial Class FRMORSEIC
         Me.lbSerie.BackColor = System.Drawing.Color.Transparent
         Me.lbSerie.Location = New System.Drawing.Point(14, 130)
         Me.lbSerie.Name = "lbSerie"
-        Me.lbSerie.SOLNONEXDbField = ""
+        Me.lbSerie.NTSDbField = ""
         Me.lbSerie.Size = New System.Drawing.Size(74, 13)
         Me.lbSerie.TabIndex = 78
         Me.lbSerie.Text = "Serie impegni:"
@@ -1103,7 +1103,7 @@ Partial Class FRMORSEIC
         Me.lbSerieLabel.BackColor = System.Drawing.Color.Transparent
         Me.lbSerieLabel.Location = New System.Drawing.Point(144, 130)
         Me.lbSerieLabel.Name = "lbSerieLabel"
-        Me.lbSerieLabel.SOLNONEXDbField = ""
+        Me.lbSerieLabel.NTSDbField = ""
         Me.lbSerieLabel.Size = New System.Drawing.Size(55, 13)
         Me.lbSerieLabel.TabIndex = 79
         Me.lbSerieLabel.Text = "(* = tutti)"

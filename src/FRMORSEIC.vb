@@ -30,7 +30,7 @@ Partial Public Class FRMORSEIC
     Public Overridable Overloads Sub InitEntity(ByRef cleGnnp As CLEORGNNP)
         oCleGnnp = cleGnnp
         ' Remote events raised by the entity are routed to GestisciEventiEntity.
-        AddHandler oCleGnnp.RemoteEvent, New SOLNONEXEventHandler(AddressOf GestisciEventiEntity)
+        AddHandler oCleGnnp.RemoteEvent, New NTSEventHandler(AddressOf GestisciEventiEntity)
     End Sub
 
     'Inizializzazione dei controlli sulla form
@@ -39,45 +39,45 @@ Partial Public Class FRMORSEIC
         ' error.
         InitControlsBeginEndInit(Me, False)
         Try
-            edSerie.SOLNONEXSetParam(oMenu, oApp.Tr(Me, 128720205494034653, "Serie impegni:"), CLN__STD.SerieMaxLen)
-            edADataCons.SOLNONEXSetParam(oMenu, oApp.Tr(Me, 128720205494190907, "Fino a data consegna:"), False)
-            edMaxnumord.SOLNONEXSetParam(oMenu, oApp.Tr(Me, 128720205494659669, "Consid. max num.ord.:"), "0", 4, 1, 9999)
-            edCodmaga.SOLNONEXSetParamTabe(oMenu, oApp.Tr(Me, 128720205494972177, "Magazzino riga:"), 200)
+            edSerie.NTSSetParam(oMenu, oApp.Tr(Me, 128720205494034653, "Serie impegni:"), CLN__STD.SerieMaxLen)
+            edADataCons.NTSSetParam(oMenu, oApp.Tr(Me, 128720205494190907, "Fino a data consegna:"), False)
+            edMaxnumord.NTSSetParam(oMenu, oApp.Tr(Me, 128720205494659669, "Consid. max num.ord.:"), "0", 4, 1, 9999)
+            edCodmaga.NTSSetParamTabe(oMenu, oApp.Tr(Me, 128720205494972177, "Magazzino riga:"), 200)
 
-            opImp2.SOLNONEXSetParam(oMenu, oApp.Tr(Me, 128720205495128431, "Impegni di produzione"), "S")
-            opImp1.SOLNONEXSetParam(oMenu, oApp.Tr(Me, 128720205495284685, "Impegni trasferimento"), "S")
-            opImp0.SOLNONEXSetParam(oMenu, oApp.Tr(Me, 128733971439593595, "Impegni clienti"), "S")
-            opPriorAffidab.SOLNONEXSetParam(oMenu, oApp.Tr(Me, 128720205495440939, "Affidabilità cliente"), "S")
-            opPriorNumero.SOLNONEXSetParam(oMenu, oApp.Tr(Me, 128720205495597193, "Data Ordine "), "S")
-            opPriorCliente.SOLNONEXSetParam(oMenu, oApp.Tr(Me, 128720205495753447, "Codice Cliente "), "S")
-            opPriorData.SOLNONEXSetParam(oMenu, oApp.Tr(Me, 128720205495909701, "Data di consegna"), "S")
+            opImp2.NTSSetParam(oMenu, oApp.Tr(Me, 128720205495128431, "Impegni di produzione"), "S")
+            opImp1.NTSSetParam(oMenu, oApp.Tr(Me, 128720205495284685, "Impegni trasferimento"), "S")
+            opImp0.NTSSetParam(oMenu, oApp.Tr(Me, 128733971439593595, "Impegni clienti"), "S")
+            opPriorAffidab.NTSSetParam(oMenu, oApp.Tr(Me, 128720205495440939, "Affidabilità cliente"), "S")
+            opPriorNumero.NTSSetParam(oMenu, oApp.Tr(Me, 128720205495597193, "Data Ordine "), "S")
+            opPriorCliente.NTSSetParam(oMenu, oApp.Tr(Me, 128720205495753447, "Codice Cliente "), "S")
+            opPriorData.NTSSetParam(oMenu, oApp.Tr(Me, 128720205495909701, "Data di consegna"), "S")
 
-            edCommecafin.SOLNONEXSetParamTabe(oMenu, oApp.Tr(Me, 128720205496222209, "a commessa"), 10)
-            edCommecaini.SOLNONEXSetParamTabe(oMenu, oApp.Tr(Me, 128720205496378463, "Da commessa"), 10)
-            ckTutto.SOLNONEXSetParam(oMenu, oApp.Tr(Me, 128720205496534717, "Solo Note di prelievo vistate"), "S", "N")
-            edAlcliente.SOLNONEXSetParamTabe(oMenu, oApp.Tr(Me, 128720205496690971, "al cliente"), 4)
-            edDalcliente.SOLNONEXSetParamTabe(oMenu, oApp.Tr(Me, 128720205496847225, "dal cliente"), 4)
-            opAlcuniClienti.SOLNONEXSetParam(oMenu, oApp.Tr(Me, 128720205497159733, "Dal cliente"), "S")
-            opTuttiClienti.SOLNONEXSetParam(oMenu, oApp.Tr(Me, 128733971566787607, "Tutti"), "S")
-            edAlladata.SOLNONEXSetParam(oMenu, oApp.Tr(Me, 128720205497315987, "alla data"), True)
-            edDalladata.SOLNONEXSetParam(oMenu, oApp.Tr(Me, 128720205497472241, "dalla data"), True)
-            opAlcuneDate.SOLNONEXSetParam(oMenu, oApp.Tr(Me, 128720205497784749, "Dalla data"), "S")
-            opTutteDate.SOLNONEXSetParam(oMenu, oApp.Tr(Me, 128720205497941003, "Qualsiasi"), "S")
-            edCodcage.SOLNONEXSetParamTabe(oMenu, oApp.Tr(Me, 128720205498097257, "Agente"), 69)
-            opAlcuniAgenti.SOLNONEXSetParam(oMenu, oApp.Tr(Me, 128720205498253511, "Agente"), "S")
-            opTuttiAgenti.SOLNONEXSetParam(oMenu, oApp.Tr(Me, 128720205498409765, "Tutti"), "S")
-            edCodzona.SOLNONEXSetParamTabe(oMenu, oApp.Tr(Me, 128720205498566019, "Zona"), 306)
-            opAlcuneZone.SOLNONEXSetParam(oMenu, oApp.Tr(Me, 128720205498722273, "Zona"), "S")
-            opTutteZone.SOLNONEXSetParam(oMenu, oApp.Tr(Me, 128720205498878527, "Tutti"), "S")
-            edTipobf.SOLNONEXSetParamTabe(oMenu, oApp.Tr(Me, 128720205499034781, "tipo bolla/fattura"), 283)
-            opAlcuneBolle.SOLNONEXSetParam(oMenu, oApp.Tr(Me, 128720205499191035, "Bolla/fattura"), "S")
-            opTutteBolle.SOLNONEXSetParam(oMenu, oApp.Tr(Me, 128733971673824337, "Tutte"), "S")
+            edCommecafin.NTSSetParamTabe(oMenu, oApp.Tr(Me, 128720205496222209, "a commessa"), 10)
+            edCommecaini.NTSSetParamTabe(oMenu, oApp.Tr(Me, 128720205496378463, "Da commessa"), 10)
+            ckTutto.NTSSetParam(oMenu, oApp.Tr(Me, 128720205496534717, "Solo Note di prelievo vistate"), "S", "N")
+            edAlcliente.NTSSetParamTabe(oMenu, oApp.Tr(Me, 128720205496690971, "al cliente"), 4)
+            edDalcliente.NTSSetParamTabe(oMenu, oApp.Tr(Me, 128720205496847225, "dal cliente"), 4)
+            opAlcuniClienti.NTSSetParam(oMenu, oApp.Tr(Me, 128720205497159733, "Dal cliente"), "S")
+            opTuttiClienti.NTSSetParam(oMenu, oApp.Tr(Me, 128733971566787607, "Tutti"), "S")
+            edAlladata.NTSSetParam(oMenu, oApp.Tr(Me, 128720205497315987, "alla data"), True)
+            edDalladata.NTSSetParam(oMenu, oApp.Tr(Me, 128720205497472241, "dalla data"), True)
+            opAlcuneDate.NTSSetParam(oMenu, oApp.Tr(Me, 128720205497784749, "Dalla data"), "S")
+            opTutteDate.NTSSetParam(oMenu, oApp.Tr(Me, 128720205497941003, "Qualsiasi"), "S")
+            edCodcage.NTSSetParamTabe(oMenu, oApp.Tr(Me, 128720205498097257, "Agente"), 69)
+            opAlcuniAgenti.NTSSetParam(oMenu, oApp.Tr(Me, 128720205498253511, "Agente"), "S")
+            opTuttiAgenti.NTSSetParam(oMenu, oApp.Tr(Me, 128720205498409765, "Tutti"), "S")
+            edCodzona.NTSSetParamTabe(oMenu, oApp.Tr(Me, 128720205498566019, "Zona"), 306)
+            opAlcuneZone.NTSSetParam(oMenu, oApp.Tr(Me, 128720205498722273, "Zona"), "S")
+            opTutteZone.NTSSetParam(oMenu, oApp.Tr(Me, 128720205498878527, "Tutti"), "S")
+            edTipobf.NTSSetParamTabe(oMenu, oApp.Tr(Me, 128720205499034781, "tipo bolla/fattura"), 283)
+            opAlcuneBolle.NTSSetParam(oMenu, oApp.Tr(Me, 128720205499191035, "Bolla/fattura"), "S")
+            opTutteBolle.NTSSetParam(oMenu, oApp.Tr(Me, 128733971673824337, "Tutte"), "S")
 
-            ckConf.SOLNONEXSetParam(oMenu, oApp.Tr(Me, 128720205499347289, "Considera 'Solo a saldo' su ord."), "S", "N")
-            ckConssoloasa.SOLNONEXSetParam(oMenu, oApp.Tr(Me, 128720205499503543, "Solo Note di prelievo vistate"), "S", "N")
+            ckConf.NTSSetParam(oMenu, oApp.Tr(Me, 128720205499347289, "Considera 'Solo a saldo' su ord."), "S", "N")
+            ckConssoloasa.NTSSetParam(oMenu, oApp.Tr(Me, 128720205499503543, "Solo Note di prelievo vistate"), "S", "N")
 
             ' Runs after the standard parameters are set, so a script can change them.
-            SOLNONEXScriptExec("InitControls", Me, Nothing)
+            NTSScriptExec("InitControls", Me, Nothing)
         Catch ex As Exception
             CLN__STD.GestError(ex, Me, "", oApp.InfoError, oApp.ErrorLogFile, True)
         End Try
@@ -449,7 +449,7 @@ Partial Public Class FRMORSEIC
             oCleGnnp.nSenuAnno = Year(Now)
             oCleGnnp.strSenuSerie = " "
             oCleGnnp.lSenuInstid = oCleGnnp.lIITTOltomo
-            FrmSenu = CType(SOLNONEXNewFormModal("FRMORSENU"), FRMORSENU)
+            FrmSenu = CType(NTSNewFormModal("FRMORSENU"), FRMORSENU)
             FrmSenu.Init(oMenu, oCleCldp, DittaCorrente, Nothing)
             FrmSenu.InitEntity(oCleGnnp)
             FrmSenu.ShowDialog()
@@ -490,14 +490,14 @@ Partial Public Class FRMORSEIC
         End Try
     End Sub
 
-    Public Overrides Function SOLNONEXGetDataAutocompletamento(ByVal strTabName As String, ByVal strDescr As String, ByVal IsCrmUser As Boolean, ByRef dsOut As System.Data.DataSet) As Boolean
+    Public Overrides Function NTSGetDataAutocompletamento(ByVal strTabName As String, ByVal strDescr As String, ByVal IsCrmUser As Boolean, ByRef dsOut As System.Data.DataSet) As Boolean
         Try
             ' Autocomplete in the two customer fields always searches ANAGRA_CLI. Other fields
             ' keep the table they asked for. After an exception the function returns False.
             If edDalcliente.ContainsFocus Or edAlcliente.ContainsFocus Then
                 strTabName = "ANAGRA_CLI"
             End If
-            Return MyBase.SOLNONEXGetDataAutocompletamento(strTabName, strDescr, IsCrmUser, dsOut)
+            Return MyBase.NTSGetDataAutocompletamento(strTabName, strDescr, IsCrmUser, dsOut)
         Catch ex As Exception
             CLN__STD.GestError(ex, Me, "", oApp.InfoError, oApp.ErrorLogFile, True)
         End Try

@@ -1,0 +1,90 @@
+Imports System.Globalization
+Imports System.IO
+Imports System.Threading
+
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+
+''' <summary>The application object of a test: its own database, and messages recorded, not shown.</summary>
+Public Class CLE__APPTEST
+  Inherits CLE__APP
+
+  Public lstMsg As New List(Of String)
+  Public RispostaMsg As MsgBoxResult = MsgBoxResult.Yes
+
+  Public Sub New(ByVal strFileIni As String)
+    MyBase.New(strFileIni)
+  End Sub
+
+  Public Overrides Function MsgBox(ByVal strMsg As String, ByVal Style As MsgBoxStyle, ByVal strTitolo As String) As MsgBoxResult
+    lstMsg.Add(strMsg)
+    Return RispostaMsg
+  End Function
+End Class
+
+''' <summary>What a test works in: a new database in a folder of its own, with company DEMO, and the
+''' menu and entity made as the start makes them.</summary>
+Public Class Ambiente
+  Implements IDisposable
+
+  Public oApp As CLE__APPTEST
+  Public oMenu As CLE__MENU
+  Public oCleGnnp As New CLEORGNNP
+  Private strDir As String
+
+  Public Sub New()
+    Thread.CurrentThread.CurrentCulture = New CultureInfo("it-IT")
+    Thread.CurrentThread.CurrentUICulture = New CultureInfo("it-IT")
+    strDir = Path.Combine(Path.GetTempPath(), "sytavan-" & Guid.NewGuid.ToString("N"))
+    Directory.CreateDirectory(strDir)
+    File.WriteAllText(Path.Combine(strDir, "SytaVan.ini"), "Ditta=DEMO" & vbCrLf & "Database=prova.db" & vbCrLf)
+    oApp = New CLE__APPTEST(Path.Combine(strDir, "SytaVan.ini"))
+    oMenu = New CLE__MENU(oApp)
+    oCleGnnp.Init(oApp)
+    Sql("INSERT INTO ANADITT (codditt, dt_ragsoc) VALUES ('DEMO', 'Ditta di prova')")
+  End Sub
+
+  Public Sub Sql(ByVal strSql As String, ByVal ParamArray oParams() As Object)
+    oApp.Db.Esegui(strSql, oParams)
+  End Sub
+
+  ''' <summary>Opens the form as the start does, shown without waiting for it to close.</summary>
+  Public Function Apri(Of T As FRM__CHIL)() As T
+    Dim frm As T = CType(CLE__AVVIO.ApriForm(GetType(T).Name, oMenu, oCleGnnp), T)
+    frm.Show()
+    Application.DoEvents()
+    Return frm
+  End Function
+
+  ''' <summary>Types strTesto into the box and leaves it, as the user does.</summary>
+  Public Shared Sub Digita(ByVal ed As Control, ByVal strTesto As String)
+    ed.Focus()
+    ed.Text = strTesto
+    CType(ed.FindForm(), FRM__CHIL).ValidaLastControl()
+    Application.DoEvents()
+  End Sub
+
+  ''' <summary>Runs azione on the first open form named strNome once it shows (a modal dialog).</summary>
+  Public Shared Sub QuandoAperto(ByVal strNome As String, ByVal azione As Action(Of Form))
+    Dim tmr As New Windows.Forms.Timer With {.Interval = 50}
+    AddHandler tmr.Tick, Sub()
+                           For Each frm As Form In Application.OpenForms
+                             If frm.Name = strNome AndAlso frm.Visible Then
+                               tmr.Stop()
+                               azione(frm)
+                               Exit Sub
+                             End If
+                           Next
+                         End Sub
+    tmr.Start()
+  End Sub
+
+  Public Sub Dispose() Implements IDisposable.Dispose
+    For Each frm As Form In Application.OpenForms.Cast(Of Form).ToList
+      frm.Dispose()
+    Next
+    Try
+      Directory.Delete(strDir, True)
+    Catch
+    End Try
+  End Sub
+End Class
