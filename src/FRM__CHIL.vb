@@ -103,6 +103,7 @@ Public Class FRM__CHIL
   ''' every value typed stands in the form's data.</summary>
   Public Sub ValidaLastControl()
     Validate()
+    If TypeOf ActiveControl Is NTSTextBoxBase Then CType(ActiveControl, NTSTextBoxBase).ValidaModifica()
     For Each grid As NTSGrid In Griglie(Me)
       CType(grid.MainView, NTSGridView).UpdateCurrentRow()
     Next

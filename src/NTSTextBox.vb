@@ -13,6 +13,7 @@ Public MustInherit Class NTSTextBoxBase
   Protected oMenu As CLE__MENU
   Protected strCaption As String = ""
   Private bValidando As Boolean
+  Private bModificato As Boolean
 
   Public Property NTSDbField As String = ""
   Public Property NTSForzaVisZoom As Boolean
@@ -32,12 +33,23 @@ Public MustInherit Class NTSTextBoxBase
 
   Protected Overrides Sub OnTextChanged(ByVal e As EventArgs)
     ' A value set by the program while the user is not in the box is the value before the next edit.
-    If Not ContainsFocus AndAlso Not bValidando Then OldEditValue = Text
+    If Not bValidando Then
+      If ContainsFocus Then bModificato = True Else OldEditValue = Text
+    End If
     MyBase.OnTextChanged(e)
+  End Sub
+
+  ''' <summary>Validates the value that the user has typed and not yet left.</summary>
+  Friend Sub ValidaModifica()
+    If Not bModificato Then Exit Sub
+    Dim e As New CancelEventArgs
+    OnValidating(e)
+    If Not e.Cancel Then OnValidated(EventArgs.Empty)
   End Sub
 
   Protected Overrides Sub OnValidating(ByVal e As CancelEventArgs)
     bValidando = True
+    bModificato = False
     If oMenu IsNot Nothing AndAlso Text <> NTSCStr(OldEditValue) AndAlso Not Controlla() Then Text = NTSCStr(OldEditValue)
     MyBase.OnValidating(e)
     If e.Cancel Then bValidando = False

@@ -58,6 +58,7 @@ Public Class Ambiente
   ''' <summary>Types strTesto into the box and leaves it, as the user does.</summary>
   Public Shared Sub Digita(ByVal ed As Control, ByVal strTesto As String)
     ed.Focus()
+
     ed.Text = strTesto
     CType(ed.FindForm(), FRM__CHIL).ValidaLastControl()
     Application.DoEvents()
