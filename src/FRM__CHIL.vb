@@ -28,9 +28,24 @@ Public Class FRM__CHIL
 
   Protected Overrides Sub OnActivated(ByVal e As EventArgs)
     MyBase.OnActivated(e)
+    ActivatedPrimaVolta(e)
+  End Sub
+
+  ''' <summary>A form shown where no window manager activates it (Xvfb) counts as activated when shown.</summary>
+  Protected Overrides Sub OnShown(ByVal e As EventArgs)
+    MyBase.OnShown(e)
+    ActivatedPrimaVolta(e)
+  End Sub
+
+  Private Sub ActivatedPrimaVolta(ByVal e As EventArgs)
     If bActivatedFirst Then Exit Sub
     bActivatedFirst = True
     RaiseEvent ActivatedFirst(Me, e)
+  End Sub
+
+  ''' <summary>Handles the key as if the user had pressed it on the form (SendKeys).</summary>
+  Friend Sub TastoPremuto(ByVal kTasto As Keys)
+    OnKeyDown(New KeyEventArgs(kTasto))
   End Sub
 
   Protected Overrides Sub OnKeyDown(ByVal e As KeyEventArgs)
@@ -111,6 +126,8 @@ Public Class FRM__CHIL
 
   ''' <summary>Shows what the entity reports.</summary>
   Public Overridable Sub GestisciEventiEntity(ByVal sender As Object, ByVal e As NTSEventArgs)
+    ' A closed form that the entity still reports to shows nothing.
+    If IsDisposed Then Exit Sub
     If e.TipoEvento = NTSEventArgs.TIPO_ERRORE Then oApp.MsgBoxErr(e.Message) Else oApp.MsgBoxInfo(e.Message)
   End Sub
 

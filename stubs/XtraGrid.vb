@@ -70,14 +70,20 @@ Namespace DevExpress.XtraGrid
         Public Sub EndInit() Implements ISupportInitialize.EndInit
         End Sub
 
-        Protected Overrides Sub OnRowValidating(ByVal e As DataGridViewCellCancelEventArgs)
-            MyBase.OnRowValidating(e)
+        ''' <summary>Every move of the current cell passes here: leaving a row commits the cell being
+        ''' edited and raises the view's BeforeLeaveRow, whose Allow False keeps the current row.</summary>
+        Protected Overrides Function SetCurrentCellAddressCore(ByVal columnIndex As Integer, ByVal rowIndex As Integer, _
+                ByVal setAnchorCellAddress As Boolean, ByVal validateCurrentCell As Boolean, ByVal throughMouseClick As Boolean) As Boolean
             Dim vw As GridView = TryCast(m_MainView, GridView)
-            If bBinding OrElse vw Is Nothing OrElse e.Cancel Then Exit Sub
-            Dim ea As New RowAllowEventArgs(e.RowIndex, True)
-            vw.RaiseBeforeLeaveRow(ea)
-            If Not ea.Allow Then e.Cancel = True
-        End Sub
+            Dim nRiga As Integer = CurrentCellAddress.Y
+            If Not bBinding AndAlso vw IsNot Nothing AndAlso nRiga >= 0 AndAlso rowIndex <> nRiga Then
+                If IsCurrentCellInEditMode AndAlso Not EndEdit() Then Return False
+                Dim ea As New RowAllowEventArgs(nRiga, True)
+                vw.RaiseBeforeLeaveRow(ea)
+                If Not ea.Allow Then Return False
+            End If
+            Return MyBase.SetCurrentCellAddressCore(columnIndex, rowIndex, setAnchorCellAddress, validateCurrentCell, throughMouseClick)
+        End Function
 
         Protected Overrides Sub OnDataError(ByVal displayErrorDialogIfNoHandler As Boolean, ByVal e As DataGridViewDataErrorEventArgs)
             ' A value that does not fit the column stays in the cell for the user to correct.

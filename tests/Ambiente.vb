@@ -47,10 +47,11 @@ Public Class Ambiente
     oApp.Db.Esegui(strSql, oParams)
   End Sub
 
-  ''' <summary>Opens the form as the start does, shown without waiting for it to close.</summary>
+  ''' <summary>Opens the form as the start does, shown and active without waiting for it to close.</summary>
   Public Function Apri(Of T As FRM__CHIL)() As T
     Dim frm As T = CType(CLE__AVVIO.ApriForm(GetType(T).Name, oMenu, oCleGnnp), T)
     frm.Show()
+    frm.Activate()
     Application.DoEvents()
     Return frm
   End Function

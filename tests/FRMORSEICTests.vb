@@ -44,10 +44,11 @@ Public Class FRMORSEICTests
       Assert.Equal("*", frm.edSerie.Text)
       Assert.Empty(amb.oApp.lstMsg)
       frm.Close()
-      amb.oCleGnnp.LeggiDatiDitta("XXX")
-      Assert.Contains("La ditta 'XXX' non esiste", amb.oApp.lstMsg.Single)
-      amb.Apri(Of FRMORSEIC)()
+      amb.Apri(Of FRMORSEIC)().Close()
       Assert.Equal(lPrimo + 1, amb.oCleGnnp.lIITTOltomo)
+      amb.oApp.Ditta = "XXX"
+      amb.Apri(Of FRMORSEIC)()
+      Assert.Contains("La ditta 'XXX' non esiste", amb.oApp.lstMsg.Single)
     End Using
   End Sub
 
