@@ -10,6 +10,11 @@ Partial Public Class FRMORSEIC
     Public bOk As Boolean
     Public oCleGnnp As CLEORGNNP
 
+    ' Init builds the controls; without this constructor the compiler's own would build them too.
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Public Sub New()
+    End Sub
+
     ''' <summary>
     ''' Always returns True. An empty Ditta means the application's current company is used.
     ''' </summary>

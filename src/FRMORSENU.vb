@@ -12,6 +12,11 @@ Public Class FRMORSENU
     Public dcNumeri As New BindingSource
     Private bConfermato As Boolean
 
+    ' Init builds the controls; without this constructor the compiler's own would build them too.
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Public Sub New()
+    End Sub
+
     Public Overloads Function Init(ByRef Menu As CLE__MENU, ByRef Param As CLE__CLDP, Optional ByVal Ditta As String = "", Optional ByRef SharedControls As CLE__EVNT = Nothing) As Boolean
         oMenu = Menu
         oApp = oMenu.App

@@ -11,6 +11,11 @@ Public Class FRMVEDTA1
     Public oCleGnnp As CLEORGNNP
     Public bDisabilitaCheckAnnoData As Boolean = False
 
+    ' Init builds the controls; without this constructor the compiler's own would build them too.
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Public Sub New()
+    End Sub
+
     '''--------------------------------------------------------------------------------------------------------------------
     Public Function Init(ByRef Menu As CLE__MENU, ByRef Param As CLE__CLDP, Optional ByVal Ditta As String = "", Optional ByRef SharedControls As CLE__EVNT = Nothing) As Boolean
 

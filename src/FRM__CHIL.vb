@@ -117,7 +117,6 @@ Public Class FRM__CHIL
   ''' <summary>Validates the control being edited and ends the edit of the grids' current rows, so that
   ''' every value typed stands in the form's data.</summary>
   Public Sub ValidaLastControl()
-    Validate()
     If TypeOf ActiveControl Is NTSTextBoxBase Then CType(ActiveControl, NTSTextBoxBase).ValidaModifica()
     For Each grid As NTSGrid In Griglie(Me)
       CType(grid.MainView, NTSGridView).UpdateCurrentRow()

@@ -42,6 +42,7 @@ Public Class FRMORSEICTests
       Assert.StartsWith("Saranno trattati solo gli Impegni non bloccati", frm.lbInfo.Text)
       Assert.Equal("9999", frm.edMaxnumord.Text)
       Assert.Equal("*", frm.edSerie.Text)
+      Assert.Same(frm.cmdOk, frm.Controls.Find("cmdOk", True).Single)
       Assert.Empty(amb.oApp.lstMsg)
       frm.Close()
       amb.Apri(Of FRMORSEIC)().Close()

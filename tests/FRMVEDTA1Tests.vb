@@ -20,6 +20,7 @@ Public Class FRMVEDTA1Tests
       Assert.True(frm.ckEvadiRigheaZero.Checked)
       Assert.False(frm.ckUnaNotaPerImpegno.Enabled)
       Assert.False(frm.ckCreaPick.Enabled)
+      Assert.Same(frm.cmdOk, frm.Controls.Find("cmdOk", True).Single)
       Assert.Empty(amb.oApp.lstMsg)
     End Using
   End Sub
