@@ -6,14 +6,19 @@ Imports DevExpress.XtraGrid.Views.Base
 Public Class NTSGrid
   Inherits DevExpress.XtraGrid.GridControl
 
+  ''' <summary>True while the cell being edited holds a value that its column refused.</summary>
+  Friend bCellaNonValida As Boolean
+
   Protected Overrides Sub OnCellValidating(ByVal e As DataGridViewCellValidatingEventArgs)
     MyBase.OnCellValidating(e)
     Dim vw As NTSGridView = TryCast(MainView, NTSGridView)
+    bCellaNonValida = False
     If vw Is Nothing OrElse Not IsCurrentCellInEditMode Then Exit Sub
     For Each col As NTSGridColumn In vw.Columns
       If col.Name = Columns(e.ColumnIndex).Name AndAlso Not col.Controlla(NTSCStr(e.FormattedValue)) Then
         vw.Segnala(col.Caption & ": " & col.strErrore)
         e.Cancel = True
+        bCellaNonValida = True
       End If
     Next
   End Sub
@@ -82,12 +87,13 @@ Public Class NTSGridView
   End Sub
 
   ''' <summary>
-  ''' Ends the edit of the current row and tells what to do with it: Abort when it has not changed,
-  ''' Yes to save it; with bChiedi the user chooses between saving (Yes), restoring (No) and staying
-  ''' (Cancel).
+  ''' Ends the edit of the current row and tells what to do with it: Cancel while a cell holds a
+  ''' refused value, Abort when the row has not changed, Yes to save it; with bChiedi the user
+  ''' chooses between saving (Yes), restoring (No) and staying (Cancel).
   ''' </summary>
   Public Function NTSSalvaRigaCorrente(ByVal dcGriglia As BindingSource, ByVal bRecordIsChanged As Boolean, _
                                        ByVal bChiedi As Boolean) As DialogResult
+    If CType(GridControl, NTSGrid).bCellaNonValida AndAlso GridControl.IsCurrentCellInEditMode Then Return DialogResult.Cancel
     UpdateCurrentRow()
     If Not bRecordIsChanged Then Return DialogResult.Abort
     If Not bChiedi Then Return DialogResult.Yes

@@ -29,7 +29,7 @@ Public Class Ambiente
   Public oApp As CLE__APPTEST
   Public oMenu As CLE__MENU
   Public oCleGnnp As New CLEORGNNP
-  Private strDir As String
+  Public strDir As String
 
   Public Sub New()
     Thread.CurrentThread.CurrentCulture = New CultureInfo("it-IT")

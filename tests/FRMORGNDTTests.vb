@@ -117,6 +117,11 @@ Public Class FRMORGNDTTests
     Using amb As New Ambiente
       Proposte(amb)
       Dim frm As FRMORGNDT = Articolo(amb, 40)
+      DigitaQuantita(frm, 0, "-1000000000")
+      frm.tlbSalva.PerformClick()
+      Assert.Contains("Q.tà evadibile: valore fuori dall'intervallo", amb.oApp.lstMsg.Single)
+      Assert.Equal(10D, Quantita(amb, "A", 7, 1))
+      amb.oApp.lstMsg.Clear()
       DigitaQuantita(frm, 0, "12")
       frm.tlbSalva.PerformClick()
       Assert.Equal(12D, Quantita(amb, "A", 7, 1))
