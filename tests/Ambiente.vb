@@ -30,6 +30,8 @@ Public Class Ambiente
   Public oMenu As CLE__MENU
   Public oCleGnnp As New CLEORGNNP
   Public strDir As String
+  ''' <summary>Closes whatever a test left open after 20 seconds, so that no test waits for ever.</summary>
+  Private WithEvents tmrScadenza As New Windows.Forms.Timer With {.Interval = 20000}
 
   Public Sub New()
     Thread.CurrentThread.CurrentCulture = New CultureInfo("it-IT")
@@ -41,6 +43,14 @@ Public Class Ambiente
     oMenu = New CLE__MENU(oApp)
     oCleGnnp.Init(oApp)
     Sql("INSERT INTO ANADITT (codditt, dt_ragsoc) VALUES ('DEMO', 'Ditta di prova')")
+    tmrScadenza.Start()
+  End Sub
+
+  Private Sub tmrScadenza_Tick(ByVal sender As Object, ByVal e As EventArgs) Handles tmrScadenza.Tick
+    tmrScadenza.Stop()
+    For Each frm As Form In Application.OpenForms.Cast(Of Form).ToList
+      frm.Dispose()
+    Next
   End Sub
 
   Public Sub Sql(ByVal strSql As String, ByVal ParamArray oParams() As Object)
@@ -81,6 +91,7 @@ Public Class Ambiente
   End Sub
 
   Public Sub Dispose() Implements IDisposable.Dispose
+    tmrScadenza.Dispose()
     For Each frm As Form In Application.OpenForms.Cast(Of Form).ToList
       frm.Dispose()
     Next
