@@ -65,14 +65,20 @@ Public Class CLEORGNNP
     Return False
   End Function
 
-  ''' <summary>The description of a code of a company table; 0 means none. An unknown code is reported
-  ''' and gives False.</summary>
+  ''' <summary>The description of a code of a company table (of the article strCodart, for the phases of
+  ''' ARTFASI); 0 means none. An unknown code is reported and gives False.</summary>
   Private Function ValCodice(ByVal strTabella As String, ByVal strCampoCod As String, ByVal strCampoDescr As String, _
-                             ByVal strNome As String, ByVal nCodice As Integer, ByRef strDescr As String) As Boolean
+                             ByVal strNome As String, ByVal nCodice As Integer, ByRef strDescr As String, _
+                             Optional ByVal strCodart As String = Nothing) As Boolean
+    Dim dtt As DataTable
     strDescr = ""
     If nCodice = 0 Then Return True
-    Dim dtt As DataTable = oApp.Db.ApriQuery("SELECT " & strCampoDescr & " FROM " & strTabella & _
-      " WHERE codditt = @p0 AND " & strCampoCod & " = @p1", strDittaCorrente, nCodice)
+    Dim strSql As String = "SELECT " & strCampoDescr & " FROM " & strTabella & " WHERE codditt = @p0 AND " & strCampoCod & " = @p1"
+    If strCodart Is Nothing Then
+      dtt = oApp.Db.ApriQuery(strSql, strDittaCorrente, nCodice)
+    Else
+      dtt = oApp.Db.ApriQuery(strSql & " AND af_codart = @p2", strDittaCorrente, nCodice, strCodart)
+    End If
     If dtt.Rows.Count = 0 Then Return Errore(strNome & " " & nCodice & " inesistente")
     strDescr = NTSCStr(dtt.Rows(0)(0))
     Return True
@@ -352,13 +358,7 @@ Public Class CLEORGNNP
 
   ''' <summary>The description of the phase of the article strGndtCodart.</summary>
   Public Overridable Function edFase_Validated(ByVal nFase As Integer, ByRef strDescr As String) As Boolean
-    strDescr = ""
-    If nFase = 0 Then Return True
-    Dim dtt As DataTable = oApp.Db.ApriQuery("SELECT af_descr FROM ARTFASI WHERE codditt = @p0 AND af_codart = @p1 AND af_fase = @p2", _
-                                             strDittaCorrente, strGndtCodart, nFase)
-    If dtt.Rows.Count = 0 Then Return Errore("Fase " & nFase & " inesistente per l'articolo " & strGndtCodart)
-    strDescr = NTSCStr(dtt.Rows(0)(0))
-    Return True
+    Return ValCodice("ARTFASI", "af_fase", "af_descr", "Fase dell'articolo " & strGndtCodart, nFase, strDescr, strGndtCodart)
   End Function
 
 #End Region

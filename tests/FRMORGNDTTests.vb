@@ -123,7 +123,7 @@ Public Class FRMORGNDTTests
       Assert.Equal(10D, Quantita(amb, "A", 7, 1))
       amb.oApp.lstMsg.Clear()
       DigitaQuantita(frm, 0, "12")
-      frm.tlbSalva.PerformClick()
+      SendKeys.Send("{F9}")
       Assert.Equal(12D, Quantita(amb, "A", 7, 1))
       Assert.Equal("22", frm.edQtaass.Text)
       Assert.Equal(22D, amb.oCleGnnp.dGndtQtaass)
@@ -170,7 +170,7 @@ Public Class FRMORGNDTTests
       frm.tlbRipristina.PerformClick()
       Assert.Equal(7D, CDec(frm.dsGndt.Tables("TTMOPERNP").Rows(0)("mn_mmquant")))
       amb.oApp.RispostaMsg = MsgBoxResult.Yes
-      frm.tlbRipristina.PerformClick()
+      SendKeys.Send("{F8}")
       Assert.Equal(10D, CDec(frm.dsGndt.Tables("TTMOPERNP").Rows(0)("mn_mmquant")))
       Assert.Equal("10,00", frm.grGndt.Rows(0).Cells("mn_mmquant").FormattedValue)
       Assert.False(amb.oCleGnnp.GndtRecordIsChanged)
