@@ -181,13 +181,6 @@ Namespace DevExpress.XtraBars
         Public ReadOnly Property DockControls As New RangeCollection(Of BarDockControl)
         Public ReadOnly Property Items As New RangeCollection(Of BarItem)
 
-        Public Sub New()
-        End Sub
-
-        Public Sub New(ByVal container As IContainer)
-            container.Add(Me)
-        End Sub
-
         Public Property Form As Control
             Get
                 Return m_Form
