@@ -29,9 +29,9 @@ Public Class FRMORSENU
         Return True
     End Function
 
+    ''' <summary>The entity's messages are shown by FRMORSEIC, which opens this dialog on its own entity.</summary>
     Public Overridable Overloads Sub InitEntity(ByRef cleGnnp As CLEORGNNP)
         oCleGnnp = cleGnnp
-        AddHandler oCleGnnp.RemoteEvent, AddressOf GestisciEventiEntity
     End Sub
 
     Public Overridable Sub InitControls()
@@ -66,7 +66,9 @@ Public Class FRMORSENU
         Try
             ValidaLastControl()
             oCleGnnp.nSenuAnno = CLN__STD.NTSCInt(edAnno.Text)
-            oCleGnnp.strSenuSerie = If(edSerie.Text = "", " ", edSerie.Text)
+            ' The series as FRMORSEIC writes its own: upper case, without spaces; none is " ".
+            oCleGnnp.strSenuSerie = UCase(CLN__STD.TestSerieMaxLen(edSerie.Text, True))
+            If oCleGnnp.strSenuSerie = "" Then oCleGnnp.strSenuSerie = " "
             If Not oCleGnnp.SenuSalva(dttNumeri) Then Exit Sub
             bConfermato = True
             Me.Close()

@@ -557,9 +557,11 @@ Public Class FRMVEDTA1
         Try
 
             ' Leaving "W" unchecks and disables both picking boxes, so a non-"W" confirmation
-            ' never sends picking flags.
+            ' never sends picking flags. Coming to "W" enables them only where Load's licence check
+            ' lets picking be offered.
             If NTSCStr(cbTipoRk.SelectedValue) = "W" Then
-                If Not Me.ckCreaPick.Enabled Then
+                If Not Me.ckCreaPick.Enabled AndAlso (oCleGnnp.ControllaModuliPickingAnazmod() OrElse (oMenu.ModuliExtDittaDitt(DittaCorrente) And 64) <> 0 _
+                    OrElse (oMenu.ModuliSupDittaDitt(DittaCorrente) And 4) <> 0) Then
                     GctlSetVisEnab(Me.ckCreaPick, False)
                     If Me.ckCreaPick.Checked Then
                         GctlSetVisEnab(Me.ckPickinglistdistinte, False)

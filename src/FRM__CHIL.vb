@@ -57,6 +57,17 @@ Public Class FRM__CHIL
     End If
   End Sub
 
+  ''' <summary>Under Mono the box of a grid cell being edited keeps its keys from the form's KeyDown: there
+  ''' they are handed on to it here, so that the bar's shortcut keys and F1 work in the cell too.</summary>
+  Protected Overrides Function ProcessCmdKey(ByRef msg As Message, ByVal keyData As Keys) As Boolean
+    If TypeOf ActiveControl Is IDataGridViewEditingControl Then
+      Dim e As New KeyEventArgs(keyData)
+      OnKeyDown(e)
+      If e.Handled Then Return True
+    End If
+    Return MyBase.ProcessCmdKey(msg, keyData)
+  End Function
+
   ''' <summary>The last characters of a text: inside a form Right names the control's edge.</summary>
   Public Shadows Function Right(ByVal strTesto As String, ByVal nLen As Integer) As String
     Return Strings.Right(strTesto, nLen)

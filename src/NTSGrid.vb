@@ -11,17 +11,31 @@ Public Class NTSGrid
 
   Protected Overrides Sub OnCellValidating(ByVal e As DataGridViewCellValidatingEventArgs)
     MyBase.OnCellValidating(e)
-    Dim vw As NTSGridView = TryCast(MainView, NTSGridView)
     bCellaNonValida = False
-    If vw Is Nothing OrElse Not IsCurrentCellInEditMode Then Exit Sub
+    If IsCurrentCellInEditMode AndAlso Not CellaValida(e.ColumnIndex, NTSCStr(e.FormattedValue)) Then e.Cancel = True
+  End Sub
+
+  ''' <summary>Mono converts the text typed before OnCellValidating: a text that its column's type can't
+  ''' hold (letters in a number) comes here, and is reported and refused in the same way.</summary>
+  Protected Overrides Sub OnDataError(ByVal displayErrorDialogIfNoHandler As Boolean, ByVal e As DataGridViewDataErrorEventArgs)
+    MyBase.OnDataError(displayErrorDialogIfNoHandler, e)
+    If IsCurrentCellInEditMode AndAlso e.ColumnIndex = CurrentCellAddress.X Then CellaValida(e.ColumnIndex, NTSCStr(CurrentCell.EditedFormattedValue))
+  End Sub
+
+  ''' <summary>Whether strTesto fits the rules of the column nColonna; if not, says why and marks the cell
+  ''' as refused.</summary>
+  Private Function CellaValida(ByVal nColonna As Integer, ByVal strTesto As String) As Boolean
+    Dim vw As NTSGridView = TryCast(MainView, NTSGridView)
+    If vw Is Nothing Then Return True
     For Each col As NTSGridColumn In vw.Columns
-      If col.Name = Columns(e.ColumnIndex).Name AndAlso Not col.Controlla(NTSCStr(e.FormattedValue)) Then
+      If col.Name = Columns(nColonna).Name AndAlso Not col.Controlla(strTesto) Then
         vw.Segnala(col.Caption & ": " & col.strErrore)
-        e.Cancel = True
         bCellaNonValida = True
+        Return False
       End If
     Next
-  End Sub
+    Return True
+  End Function
 End Class
 
 ''' <summary>

@@ -85,10 +85,49 @@ Namespace DevExpress.XtraGrid
             Return MyBase.SetCurrentCellAddressCore(columnIndex, rowIndex, setAnchorCellAddress, validateCurrentCell, throughMouseClick)
         End Function
 
+        ''' <summary>Where the view allows adding rows, the user types a new row into a blank row of the
+        ''' bound list that stands last: there is one as soon as the grid is entered, and the edit of
+        ''' the last row puts another below it.</summary>
+        Private Sub AggiungiRigaVuota()
+            Dim vw As GridView = TryCast(m_MainView, GridView)
+            Dim dv As DataView = TryCast(TryCast(m_DataSource, BindingSource)?.List, DataView)
+            If vw Is Nothing OrElse dv Is Nothing OrElse Not (vw.OptionsBehavior.Editable AndAlso vw.OptionsBehavior.AllowAddRows) Then Exit Sub
+            dv.Table.Rows.Add(dv.Table.NewRow())
+        End Sub
+
+        Protected Overrides Sub OnEnter(ByVal e As EventArgs)
+            MyBase.OnEnter(e)
+            If Rows.Count > 0 Then Exit Sub
+            AggiungiRigaVuota()
+            If Rows.Count > 0 Then CurrentCell = Rows(0).Cells.Cast(Of DataGridViewCell).FirstOrDefault(Function(c) c.Visible)
+        End Sub
+
+        Protected Overrides Sub OnCellBeginEdit(ByVal e As DataGridViewCellCancelEventArgs)
+            MyBase.OnCellBeginEdit(e)
+            If e.RowIndex = Rows.Count - 1 Then AggiungiRigaVuota()
+        End Sub
+
         Protected Overrides Sub OnDataError(ByVal displayErrorDialogIfNoHandler As Boolean, ByVal e As DataGridViewDataErrorEventArgs)
             ' A value that does not fit the column stays in the cell for the user to correct.
             e.Cancel = True
         End Sub
+    End Class
+
+    ''' <summary>A check cell whose field holds its column's TrueValue and FalseValue (Mono's cell reads
+    ''' and writes only True and False): the cell shows the field as True or False and stores back
+    ''' TrueValue or FalseValue.</summary>
+    Friend Class CellaSpunta
+        Inherits DataGridViewCheckBoxCell
+
+        Protected Overrides Function GetValue(ByVal rowIndex As Integer) As Object
+            Return Object.Equals(MyBase.GetValue(rowIndex), TrueValue)
+        End Function
+
+        Protected Overrides Function SetValue(ByVal rowIndex As Integer, ByVal value As Object) As Boolean
+            Dim bSpunta As Boolean
+            Boolean.TryParse(Convert.ToString(value), bSpunta)
+            Return MyBase.SetValue(rowIndex, If(bSpunta, TrueValue, FalseValue))
+        End Function
     End Class
 
 End Namespace
@@ -351,7 +390,7 @@ Namespace DevExpress.XtraGrid.Views.Grid
                 Dim chk As RepositoryItemCheckEdit = TryCast(col.ColumnEdit, RepositoryItemCheckEdit)
                 Dim gc As DataGridViewColumn
                 If chk IsNot Nothing Then
-                    gc = New DataGridViewCheckBoxColumn With {.TrueValue = chk.ValueChecked, .FalseValue = chk.ValueUnchecked}
+                    gc = New DataGridViewCheckBoxColumn With {.CellTemplate = New CellaSpunta, .TrueValue = chk.ValueChecked, .FalseValue = chk.ValueUnchecked}
                 Else
                     gc = New DataGridViewTextBoxColumn
                 End If
@@ -367,7 +406,9 @@ Namespace DevExpress.XtraGrid.Views.Grid
 
         Friend Sub Sync()
             If GridControl Is Nothing Then Exit Sub
-            GridControl.AllowUserToAddRows = OptionsBehavior.Editable AndAlso OptionsBehavior.AllowAddRows
+            ' Mono's DataGridView loses the values typed in its own new row of a bound list: GridControl
+            ' keeps a blank row of the list last instead.
+            GridControl.AllowUserToAddRows = False
             GridControl.AllowUserToDeleteRows = OptionsBehavior.Editable AndAlso OptionsBehavior.AllowDeleteRows
             If RowHeight > 0 Then GridControl.RowTemplate.Height = Math.Max(RowHeight, MinRowHeight) + 4
             For Each col As GridColumn In Columns

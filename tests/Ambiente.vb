@@ -1,5 +1,6 @@
 Imports System.Globalization
 Imports System.IO
+Imports System.Text.RegularExpressions
 Imports System.Threading
 
 <Assembly: CollectionBehavior(DisableTestParallelization:=True)>
@@ -73,6 +74,25 @@ Public Class Ambiente
     ed.Text = strTesto
     CType(ed.FindForm(), FRM__CHIL).ValidaLastControl()
     Application.DoEvents()
+  End Sub
+
+  ''' <summary>Presses strTasti on the active control of the form as Mono's message loop hands keys on:
+  ''' PreProcessControlMessage, then the control. {NAME} is a key by name; a letter or digit is typed.</summary>
+  Public Shared Sub Premi(ByVal frm As Form, ByVal strTasti As String)
+    For Each m As Match In Regex.Matches(strTasti, "\{(\w+)\}|.")
+      If m.Groups(1).Success Then
+        Messaggio(frm.ActiveControl, &H100, CInt([Enum].Parse(GetType(Keys), m.Groups(1).Value, True)))
+      Else
+        Messaggio(frm.ActiveControl, &H100, AscW(m.Value.ToUpper))
+        Messaggio(frm.ActiveControl, &H102, AscW(m.Value))
+      End If
+      Application.DoEvents()
+    Next
+  End Sub
+
+  Private Shared Sub Messaggio(ByVal ctrl As Control, ByVal nMsg As Integer, ByVal nParam As Integer)
+    Dim msg As Message = Message.Create(ctrl.Handle, nMsg, New IntPtr(nParam), IntPtr.Zero)
+    If ctrl.PreProcessControlMessage(msg) <> PreProcessControlState.MessageProcessed Then ctrl.WindowTarget.OnMessage(msg)
   End Sub
 
   ''' <summary>Runs azione on the first open form named strNome once it shows (a modal dialog).</summary>

@@ -202,14 +202,18 @@ Public Class FRMORSEICTests
       Ambiente.QuandoAperto("FRMORSENU", Sub(f)
                                            Dim senu As FRMORSENU = CType(f, FRMORSENU)
                                            Assert.Equal(CStr(Now.Year), senu.edAnno.Text)
-                                           senu.edAnno.Text = "2026"
-                                           senu.edSerie.Text = "A"
-                                           senu.dttNumeri.Rows.Add(2)
-                                           senu.dttNumeri.Rows.Add(1)
+                                           Ambiente.Digita(senu.edAnno, "2026")
+                                           Ambiente.Digita(senu.edSerie, " a")
+                                           senu.cmdOk.PerformClick()
+                                           Assert.True(senu.Visible)
+                                           senu.grNumeri.Focus()
+                                           Ambiente.Premi(senu, "1{DOWN}2{DOWN}3")
                                            senu.cmdOk.PerformClick()
                                          End Sub)
       frm.cmdSeleziona.PerformClick()
       Assert.True(frm.bOk)
+      Assert.Equal("Indicare almeno un numero d'ordine", amb.oApp.lstMsg.Single)
+      Assert.Equal("1A,2A,3A", amb.oApp.Db.Scalare("SELECT group_concat(tt_numord || tt_serie) FROM TTOLTOMO WHERE instid = @p0", amb.oCleGnnp.lIITTOltomo))
       Assert.Equal("2,1", Selezionati(amb))
     End Using
   End Sub

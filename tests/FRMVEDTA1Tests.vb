@@ -37,6 +37,15 @@ Public Class FRMVEDTA1Tests
       Assert.False(frm.ckPickinglistdistinte.Enabled)
       Assert.True(frm.ckUnaNotaPerImpegno.Enabled)
       Assert.True(frm.ckUnaNotaPerImpegno.Checked)
+      frm.cbTipoRk.Focus()
+      Ambiente.Premi(frm, "{HOME}{END}{UP}")
+      Assert.Equal("W", frm.cbTipoRk.SelectedValue)
+      Assert.False(frm.ckCreaPick.Enabled)
+      Assert.False(frm.ckPickinglistdistinte.Enabled)
+      frm.cmdOk.PerformClick()
+      Assert.True(frm.bOk)
+      Assert.False(amb.oCleGnnp.bDtacCreaPicking)
+      Assert.False(amb.oCleGnnp.bDtacPickingDistinti)
     End Using
   End Sub
 
