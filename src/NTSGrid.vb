@@ -15,11 +15,16 @@ Public Class NTSGrid
     If IsCurrentCellInEditMode AndAlso Not CellaValida(e.ColumnIndex, NTSCStr(e.FormattedValue)) Then e.Cancel = True
   End Sub
 
-  ''' <summary>Mono converts the text typed before OnCellValidating: a text that its column's type can't
-  ''' hold (letters in a number) comes here, and is reported and refused in the same way.</summary>
+  ''' <summary>Mono converts the text typed before OnCellValidating: a text that it can't read into the
+  ''' column's type (letters in a number; a number with thousands separators) comes here, and is
+  ''' reported and refused in the same way.</summary>
   Protected Overrides Sub OnDataError(ByVal displayErrorDialogIfNoHandler As Boolean, ByVal e As DataGridViewDataErrorEventArgs)
     MyBase.OnDataError(displayErrorDialogIfNoHandler, e)
-    If IsCurrentCellInEditMode AndAlso e.ColumnIndex = CurrentCellAddress.X Then CellaValida(e.ColumnIndex, NTSCStr(CurrentCell.EditedFormattedValue))
+    If Not IsCurrentCellInEditMode OrElse e.ColumnIndex <> CurrentCellAddress.X Then Exit Sub
+    If CellaValida(e.ColumnIndex, NTSCStr(CurrentCell.EditedFormattedValue)) Then
+      CType(MainView, NTSGridView).Segnala(Columns(e.ColumnIndex).HeaderText & ": valore non valido")
+      bCellaNonValida = True
+    End If
   End Sub
 
   ''' <summary>Whether strTesto fits the rules of the column nColonna; if not, says why and marks the cell
