@@ -281,7 +281,7 @@ Public Class CLEORGNNP
 
   ''' <summary>
   ''' Writes the changed rows' quantity, packages and "fulfilled in full" to TTMOPERNP (bDelete: removes
-  ''' them). In article mode a quantity that takes the article's assigned total (job, lot, phase and
+  ''' them). In article mode a change that raises the article's assigned total (job, lot, phase and
   ''' size as given) above dGndtDispon is reported and nothing is written.
   ''' </summary>
   Public Overridable Function GndtSalva(ByVal bDelete As Boolean, ByVal strCommeca As String, ByVal strLotto As String, _
@@ -291,10 +291,12 @@ Public Class CLEORGNNP
     If strGndtCodart <> "" AndAlso Not bDelete Then
       Dim dQta As Decimal = NTSCDec(oApp.Db.Scalare("SELECT SUM(mn_mmquant) FROM TTMOPERNP" & GNDT_ARTICOLO, strDittaCorrente, _
         strGndtCodart, NTSCInt(strCommeca), NTSCInt(strLotto), NTSCInt(strFase), NTSCInt(strTaglia)))
+      Dim dVariazione As Decimal = 0
       For Each dr As DataRow In dttMod.Rows
-        dQta += NTSCDec(dr("mn_mmquant")) - NTSCDec(dr("mn_mmquant", DataRowVersion.Original))
+        dVariazione += NTSCDec(dr("mn_mmquant")) - NTSCDec(dr("mn_mmquant", DataRowVersion.Original))
       Next
-      If dQta > dGndtDispon Then
+      dQta += dVariazione
+      If dVariazione > 0 AndAlso dQta > dGndtDispon Then
         Return Errore("La quantità assegnata (" & dQta.ToString(oApp.FormatQta) & ") supera la quantità disponibile (" & _
                       dGndtDispon.ToString(oApp.FormatQta) & ")")
       End If

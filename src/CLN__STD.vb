@@ -83,8 +83,9 @@ Public NotInheritable Class CLN__STD
   ''' unchanged when it is no date.</summary>
   Public Shared Function IntSetDate(ByVal strData As String) As String
     Dim dData As Date
-    Dim strFormati() As String = {"d/M/yyyy", "d/M/yy", "d/M", "d", "ddMM", "ddMMyy", "ddMMyyyy", "d-M-yyyy", "d.M.yyyy"}
+    Dim strFormati() As String = {"d/M/yyyy", "d/M/yy", "d/M", "ddMM", "ddMMyy", "ddMMyyyy", "d-M-yyyy", "d.M.yyyy"}
     strData = NTSCStr(strData).Trim
+    If strData Like "#" OrElse strData Like "##" Then strData &= "/" & Now.Month
     If Date.TryParseExact(strData, strFormati, CultureInfo.CurrentCulture, DateTimeStyles.AllowWhiteSpaces, dData) Then
       Return dData.ToShortDateString
     End If

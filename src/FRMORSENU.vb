@@ -65,6 +65,8 @@ Public Class FRMORSENU
     Public Overridable Sub cmdOk_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdOk.Click
         Try
             ValidaLastControl()
+            ' A number that the grid refused stays in its cell for the user to correct.
+            If grNumeri.bCellaNonValida AndAlso grNumeri.IsCurrentCellInEditMode Then Exit Sub
             oCleGnnp.nSenuAnno = CLN__STD.NTSCInt(edAnno.Text)
             ' The series as FRMORSEIC writes its own: upper case, without spaces; none is " ".
             oCleGnnp.strSenuSerie = UCase(CLN__STD.TestSerieMaxLen(edSerie.Text, True))

@@ -451,7 +451,7 @@ Public Class FRMVEDTA1
 
     End Sub
 
-    Public Overridable Sub edAnnofat_Validated(ByVal sender As Object, ByVal e As System.EventArgs) Handles edAnnofat.Validated
+    Public Overridable Sub edAnnofat_Validated(ByVal sender As Object, ByVal e As System.EventArgs) Handles edAnnofat.ValidatedAndChanged
 
         Try
 
@@ -476,7 +476,7 @@ Public Class FRMVEDTA1
 
     End Sub
     '''--------------------------------------------------------------------------------------------------
-    Public Overridable Sub edSerfat_Validated(ByVal sender As Object, ByVal e As System.EventArgs) Handles edSerfat.Validated
+    Public Overridable Sub edSerfat_Validated(ByVal sender As Object, ByVal e As System.EventArgs) Handles edSerfat.ValidatedAndChanged
 
         Dim strSerie As String = ""
         Dim strError As String
@@ -489,9 +489,10 @@ Public Class FRMVEDTA1
 
             ''' Uso una routine che faccia un controllo diverso
             ''' solo per un numero definito di caratteri billing rispetto ai driver ODBC
-            strSerie = TestSerieMaxLen(edSerfat.Text, False)
-            ' The series may be shortened to the allowed length. The text is reassigned only when
-            ' it actually changed.
+            strSerie = UCase(TestSerieMaxLen(edSerfat.Text, True))
+            If strSerie = "" Then strSerie = " "
+            ' The series is cut to the allowed length and written as FRMORSEIC writes its own: upper
+            ' case, without spaces; none is " ". The text is reassigned only when it changed.
             If strSerie <> edSerfat.Text Then
                 edSerfat.Text = strSerie
             End If
@@ -586,7 +587,7 @@ Public Class FRMVEDTA1
 
     End Sub
 
-    Public Overridable Sub cbTipork_Leave(ByVal sender As Object, ByVal e As EventArgs) Handles cbTipoRk.Leave
+    Public Overridable Sub cbTipork_Leave(ByVal sender As Object, ByVal e As EventArgs) Handles cbTipoRk.SelectedValueChanged
         Try
             edAnnofat.Text = NTSCStr(Year(NTSCDate("01/01/" + edAnnofat.Text)))
             edNumfat.Text = NTSCStr(oCleGnnp.LegNuma(NTSCStr(Me.cbTipoRk.SelectedValue), edSerfat.Text, NTSCInt(edAnnofat.Text)))

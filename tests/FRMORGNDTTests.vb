@@ -174,7 +174,7 @@ Public Class FRMORGNDTTests
   Public Sub OltreIlDisponibileRifiuta()
     Using amb As New Ambiente
       Proposte(amb)
-      Dim frm As FRMORGNDT = Articolo(amb, 20)
+      Dim frm As FRMORGNDT = Articolo(amb, 15)
       DigitaQuantita(frm, 0, "16")
       frm.tlbSalva.PerformClick()
       Assert.Contains("supera la quantità disponibile", amb.oApp.lstMsg.Single)
@@ -182,6 +182,11 @@ Public Class FRMORGNDTTests
       Assert.Equal(16D, CDec(frm.dsGndt.Tables("TTMOPERNP").Rows(0)("mn_mmquant")))
       frm.Close()
       Assert.False(frm.IsDisposed)
+      Assert.Equal(2, amb.oApp.lstMsg.Count)
+      ' Lowering a total that is already above the available quantity is saved.
+      DigitaQuantita(frm, 0, "8")
+      Ambiente.Premi(frm, "{F9}")
+      Assert.Equal(8D, Quantita(amb, "A", 7, 1))
       Assert.Equal(2, amb.oApp.lstMsg.Count)
     End Using
   End Sub

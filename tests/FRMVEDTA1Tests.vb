@@ -57,12 +57,19 @@ Public Class FRMVEDTA1Tests
       Assert.Equal("1", frm.edNumfat.Text)
       Ambiente.Digita(frm.edAnnofat, "2025")
       Assert.Equal("91", frm.edNumfat.Text)
-      Ambiente.Digita(frm.edSerfat, "X")
+      Ambiente.Digita(frm.edSerfat, " x")
+      Assert.Equal("X", frm.edSerfat.Text)
       Assert.Equal("6", frm.edNumfat.Text)
+      ' A number typed stays when the boxes it depends on are passed through unchanged.
+      Ambiente.Digita(frm.edNumfat, "100")
+      For Each ctl As Control In New Control() {frm.edSerfat, frm.edAnnofat, frm.cbTipoRk}
+        ctl.Focus()
+        Ambiente.Premi(frm, "{TAB}")
+      Next
+      Assert.Equal("100", frm.edNumfat.Text)
       frm.cbTipoRk.Focus()
-      frm.cbTipoRk.SelectedValue = "A"
-      frm.edNumfat.Focus()
-      Application.DoEvents()
+      Ambiente.Premi(frm, "{UP}")
+      Assert.Equal("A", frm.cbTipoRk.SelectedValue)
       Assert.Equal("13", frm.edNumfat.Text)
     End Using
   End Sub

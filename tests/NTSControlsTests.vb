@@ -16,6 +16,8 @@ Public Class NTSControlsTests
       Ambiente.Digita(frm.edADataCons, "")
       Ambiente.Digita(frm.edADataCons, "0301")
       Assert.Equal(New Date(Now.Year, 1, 3).ToShortDateString, frm.edADataCons.Text)
+      Ambiente.Digita(frm.edADataCons, "20")
+      Assert.Equal(New Date(Now.Year, Now.Month, 20).ToShortDateString, frm.edADataCons.Text)
       Assert.Equal(3, amb.oApp.lstMsg.Count)
       Assert.Contains("fuori dall'intervallo", amb.oApp.lstMsg(0))
       Assert.Contains("Data non valida", amb.oApp.lstMsg(1))
