@@ -1,7 +1,5 @@
 Imports System.Data.SqlClient
 
-Imports SytaVan.CLE__COSTANTI
-Imports SytaVan.CLE__STRINGHE
 
 
 Partial Public Class FRMORGNDT
