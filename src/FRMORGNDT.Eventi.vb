@@ -70,7 +70,7 @@ Partial Public Class FRMORGNDT
           edImpegno.Text = NTSCStr(oCleGnnp.lGndtNumdoc) + "/" + NTSCStr(oCleGnnp.strGndtSerie)
         End If
         edImpegno.Text = edImpegno.Text + " del " + _
-          CType(NTSCDate(dsGndt.Tables("TTMOPERNP").Rows(0).Item("mn_datord")), Date).ToShortDateString
+          NTSCDate(dsGndt.Tables("TTMOPERNP").Rows(0).Item("mn_datord")).ToShortDateString
         lbCliente.Text = oApp.Tr(Me, 130421126327086652, "Cliente:")
         edCliente.Text = NTSCStr(dsGndt.Tables("TTMOPERNP").Rows(0).Item("mn_conto")) + " - " + _
         NTSCStr(dsGndt.Tables("TTMOPERNP").Rows(0).Item("mn_descr1"))
@@ -273,7 +273,7 @@ Partial Public Class FRMORGNDT
     Catch ex As Exception
       ' The cursor is reset here too, so an exception does not leave the wait cursor on.
       Me.Cursor = Cursors.Default
-      Dim strErr As String = CLN__STD.GestError(ex, Me, "", oApp.InfoError, oApp.ErrorLogFile, True)
+      CLN__STD.GestError(ex, Me, "", oApp.InfoError, oApp.ErrorLogFile, True)
     End Try
 
   End Sub
@@ -306,7 +306,7 @@ Partial Public Class FRMORGNDT
     Try
       Salva()
     Catch ex As Exception
-      Dim strErr As String = CLN__STD.GestError(ex, Me, "", oApp.InfoError, oApp.ErrorLogFile, True)
+      CLN__STD.GestError(ex, Me, "", oApp.InfoError, oApp.ErrorLogFile, True)
     End Try
   End Sub
 
@@ -323,7 +323,7 @@ Partial Public Class FRMORGNDT
       grvGndt.NTSRipristinaRigaCorrenteAfter()
 
     Catch ex As Exception
-      Dim strErr As String = CLN__STD.GestError(ex, Me, "", oApp.InfoError, oApp.ErrorLogFile, True)
+      CLN__STD.GestError(ex, Me, "", oApp.InfoError, oApp.ErrorLogFile, True)
     End Try
   End Sub
 
@@ -347,7 +347,7 @@ Partial Public Class FRMORGNDT
         e.Allow = False
       End If
     Catch ex As Exception
-      Dim strErr As String = CLN__STD.GestError(ex, Me, "", oApp.InfoError, oApp.ErrorLogFile, True)
+      CLN__STD.GestError(ex, Me, "", oApp.InfoError, oApp.ErrorLogFile, True)
     End Try
   End Sub
 

@@ -35,7 +35,7 @@ Partial Public Class FRMORSEIC
     Public Overridable Overloads Sub InitEntity(ByRef cleGnnp As CLEORGNNP)
         oCleGnnp = cleGnnp
         ' Remote events raised by the entity are routed to GestisciEventiEntity.
-        AddHandler oCleGnnp.RemoteEvent, New NTSEventHandler(AddressOf GestisciEventiEntity)
+        AddHandler oCleGnnp.RemoteEvent, AddressOf GestisciEventiEntity
     End Sub
 
     'Inizializzazione dei controlli sulla form

@@ -54,7 +54,6 @@ Public Class FRMVEDTA1
     '''--------------------------------------------------------------------------------------------------------------------
     Public Overridable Sub InitControls()
 
-        Dim strError As String
         Dim ex As Exception
 
         ' Controls are set up between these begin/end calls. The end call still runs after a
@@ -89,7 +88,7 @@ Public Class FRMVEDTA1
 
         Catch ex
 
-            strError = GestError(ex, Me, "", oApp.InfoError, oApp.ErrorLogFile, True)
+            GestError(ex, Me, "", oApp.InfoError, oApp.ErrorLogFile, True)
 
         End Try
 
@@ -100,7 +99,6 @@ Public Class FRMVEDTA1
     '''-------------------------------------------------------------------------------------------------------------------
     Public Overridable Sub FRMVEDTA1_Load(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.Load
 
-        Dim ckRet As Boolean
 
         Try
 
@@ -118,8 +116,6 @@ Public Class FRMVEDTA1
 
             '''-----------------
             edDatfat.Text = NTSCDate(Now).ToShortDateString
-
-            edAnnofat.Text = NTSCStr(oCleGnnp.nDtacEscomp)
 
             ' The type defaults to "B" unless the entity already carries one.
             Me.cbTipoRk.SelectedValue = "B"
@@ -159,12 +155,10 @@ Public Class FRMVEDTA1
                 If (oCleGnnp.ControllaModuliPickingAnazmod() OrElse (oMenu.ModuliExtDittaDitt(DittaCorrente) And 64) <> 0 _
                     OrElse (oMenu.ModuliSupDittaDitt(DittaCorrente) And 4) <> 0) Then
 
-                    ckRet = CBool(oMenu.GetSettingBus("BSORGNNP", "RECENT", ".", "CreaPicking", "0", " ", "0"))
-                    Me.ckCreaPick.Checked = IIf(ckRet = True, True, False)
+                    Me.ckCreaPick.Checked = CBool(oMenu.GetSettingBus("BSORGNNP", "RECENT", ".", "CreaPicking", "0", " ", "0"))
                     GctlSetVisEnab(Me.ckCreaPick, False)
 
-                    ckRet = CBool(oMenu.GetSettingBus("BSORGNNP", "RECENT", ".", "GeneraPickingDistinti", "0", " ", "0"))
-                    Me.ckPickinglistdistinte.Checked = IIf(ckRet = True, True, False)
+                    Me.ckPickinglistdistinte.Checked = CBool(oMenu.GetSettingBus("BSORGNNP", "RECENT", ".", "GeneraPickingDistinti", "0", " ", "0"))
 
                     If ckCreaPick.Checked Then
                         GctlSetVisEnab(Me.ckPickinglistdistinte, False)
@@ -180,8 +174,7 @@ Public Class FRMVEDTA1
             ' later does not re-enable this box.
             If oCleGnnp.strDtacTipork = "W" Then
                 GctlSetVisEnab(Me.ckUnaNotaPerImpegno, False)
-                ckRet = CBool(oMenu.GetSettingBus("BSORGNNP", "RECENT", ".", "UnaNotaPerOgniImpegno", "0", " ", "0"))
-                Me.ckUnaNotaPerImpegno.Checked = IIf(ckRet = True, True, False)
+                Me.ckUnaNotaPerImpegno.Checked = CBool(oMenu.GetSettingBus("BSORGNNP", "RECENT", ".", "UnaNotaPerOgniImpegno", "0", " ", "0"))
             Else
                 Me.ckUnaNotaPerImpegno.Checked = False
                 Me.ckUnaNotaPerImpegno.Enabled = False
@@ -193,8 +186,7 @@ Public Class FRMVEDTA1
 
         Catch ex As Exception
 
-            Dim strError As String
-            strError = GestError(ex, Me, "", oApp.InfoError, oApp.ErrorLogFile, True)
+            GestError(ex, Me, "", oApp.InfoError, oApp.ErrorLogFile, True)
 
         End Try
 
@@ -213,7 +205,7 @@ Public Class FRMVEDTA1
 
         Catch ex As Exception
 
-            Dim strError As String = GestError(ex, Me, "", oApp.InfoError, oApp.ErrorLogFile, True)
+            GestError(ex, Me, "", oApp.InfoError, oApp.ErrorLogFile, True)
 
         End Try
 
@@ -222,7 +214,6 @@ Public Class FRMVEDTA1
     '''------------------------------------------------------------------------------------------------------------------
     Public Overridable Sub cmdOk_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmdOk.Click
 
-        Dim strError As String
         Dim tb As New DataTable
         Dim bCanCreatePick As Boolean = False
 
@@ -288,8 +279,8 @@ Public Class FRMVEDTA1
             ' A disabled box is never read. The flag is forced to False so no stale check reaches
             ' the engine.
             If ckUnaNotaPerImpegno.Enabled Then
-                oCleGnnp.bDtacUnaNotaPerImpegno = IIf(ckUnaNotaPerImpegno.Checked = True, True, False)
-                oMenu.SaveSettingBus("BSORGNNP", "RECENT", ".", "UnaNotaPerOgniImpegno", NTSCStr(IIf(ckUnaNotaPerImpegno.Checked = True, "-1", "0")), " ", "NS.", "...", "...")
+                oCleGnnp.bDtacUnaNotaPerImpegno = ckUnaNotaPerImpegno.Checked
+                oMenu.SaveSettingBus("BSORGNNP", "RECENT", ".", "UnaNotaPerOgniImpegno", NTSCStr(IIf(ckUnaNotaPerImpegno.Checked, "-1", "0")), " ", "NS.", "...", "...")
             Else
                 oCleGnnp.bDtacUnaNotaPerImpegno = False
             End If
@@ -315,8 +306,8 @@ Public Class FRMVEDTA1
                 oCleGnnp.bDtacVariaAcc = True
             End If
 
-            oCleGnnp.bDtacCreaPicking = IIf(Me.ckCreaPick.Checked, True, False)
-            oCleGnnp.bDtacPickingDistinti = IIf(Me.ckPickinglistdistinte.Checked, True, False)
+            oCleGnnp.bDtacCreaPicking = Me.ckCreaPick.Checked
+            oCleGnnp.bDtacPickingDistinti = Me.ckPickinglistdistinte.Checked
 
             ' bOk becomes True only on this path. Every Exit Sub above, and any caught exception,
             ' leaves it unchanged and leaves the entity fields unassigned.
@@ -325,7 +316,7 @@ Public Class FRMVEDTA1
 
         Catch ex As Exception
 
-            strError = GestError(ex, Me, "", oApp.InfoError, oApp.ErrorLogFile, True)
+            GestError(ex, Me, "", oApp.InfoError, oApp.ErrorLogFile, True)
 
         Finally
 
@@ -358,8 +349,7 @@ Public Class FRMVEDTA1
 
         Catch ex As Exception
 
-            Dim strError As String
-            strError = GestError(ex, Me, "", oApp.InfoError, oApp.ErrorLogFile, True)
+            GestError(ex, Me, "", oApp.InfoError, oApp.ErrorLogFile, True)
 
         End Try
 
@@ -370,7 +360,6 @@ Public Class FRMVEDTA1
         Dim tOrd As New DataTable
         Dim tTra As New DataTable
         Dim ex As Exception
-        Dim strError As String
 
         Try
 
@@ -415,7 +404,7 @@ Public Class FRMVEDTA1
 
         Catch ex
 
-            strError = GestError(ex, Me, "", oApp.InfoError, oApp.ErrorLogFile, True)
+            GestError(ex, Me, "", oApp.InfoError, oApp.ErrorLogFile, True)
 
         End Try
 
@@ -424,7 +413,6 @@ Public Class FRMVEDTA1
     Public Overridable Sub edVettor_Validated(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles edVettor.Validated
 
         Dim strErr As String = ""
-        Dim strError As String
 
         Try
 
@@ -445,7 +433,7 @@ Public Class FRMVEDTA1
 
         Catch ex As Exception
 
-            strError = GestError(ex, Me, "", oApp.InfoError, oApp.ErrorLogFile, True)
+            GestError(ex, Me, "", oApp.InfoError, oApp.ErrorLogFile, True)
 
         End Try
 
@@ -469,8 +457,7 @@ Public Class FRMVEDTA1
 
         Catch ex As Exception
 
-            Dim strError As String
-            strError = GestError(ex, Me, "", oApp.InfoError, oApp.ErrorLogFile, True)
+            GestError(ex, Me, "", oApp.InfoError, oApp.ErrorLogFile, True)
 
         End Try
 
@@ -479,7 +466,6 @@ Public Class FRMVEDTA1
     Public Overridable Sub edSerfat_Validated(ByVal sender As Object, ByVal e As System.EventArgs) Handles edSerfat.ValidatedAndChanged
 
         Dim strSerie As String = ""
-        Dim strError As String
 
         Try
 
@@ -502,7 +488,7 @@ Public Class FRMVEDTA1
 
         Catch ex As Exception
 
-            strError = GestError(ex, Me, "", oApp.InfoError, oApp.ErrorLogFile, True)
+            GestError(ex, Me, "", oApp.InfoError, oApp.ErrorLogFile, True)
 
         End Try
 
@@ -520,8 +506,7 @@ Public Class FRMVEDTA1
 
         Catch ex As Exception
 
-            Dim strError As String
-            strError = GestError(ex, Me, "", oApp.InfoError, oApp.ErrorLogFile, True)
+            GestError(ex, Me, "", oApp.InfoError, oApp.ErrorLogFile, True)
 
         End Try
     End Sub
@@ -545,15 +530,13 @@ Public Class FRMVEDTA1
 
         Catch ex As Exception
 
-            Dim strError As String
-            strError = GestError(ex, Me, "", oApp.InfoError, oApp.ErrorLogFile, True)
+            GestError(ex, Me, "", oApp.InfoError, oApp.ErrorLogFile, True)
 
         End Try
 
     End Sub
     Public Overridable Sub cbTipoRk_SelectedValueChanged(ByVal sender As Object, ByVal e As EventArgs) Handles cbTipoRk.SelectedValueChanged
 
-        Dim strError As String
 
         Try
 
@@ -581,7 +564,7 @@ Public Class FRMVEDTA1
 
         Catch ex As Exception
 
-            strError = GestError(ex, Me, "", oApp.InfoError, oApp.ErrorLogFile, True)
+            GestError(ex, Me, "", oApp.InfoError, oApp.ErrorLogFile, True)
 
         End Try
 
@@ -592,8 +575,7 @@ Public Class FRMVEDTA1
             edAnnofat.Text = NTSCStr(Year(NTSCDate("01/01/" + edAnnofat.Text)))
             edNumfat.Text = NTSCStr(oCleGnnp.LegNuma(NTSCStr(Me.cbTipoRk.SelectedValue), edSerfat.Text, NTSCInt(edAnnofat.Text)))
         Catch ex As Exception
-            Dim strError As String
-            strError = GestError(ex, Me, "", oApp.InfoError, oApp.ErrorLogFile, True)
+            GestError(ex, Me, "", oApp.InfoError, oApp.ErrorLogFile, True)
         End Try
     End Sub
 End Class
