@@ -204,12 +204,12 @@ Partial Public Class FRMORSEIC
     End Sub
 
     Public Overridable Sub edSerie_ValidatedAndChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles edSerie.ValidatedAndChanged
-        Dim strInBookmark As String = ""
+        Dim strSerie As String = ""
         Try
             ' The series is cut to the maximum length. It is empty-safe because an empty series
             ' then becomes "*", which means all series.
-            strInBookmark = CLN__STD.TestSerieMaxLen(edSerie.Text, False)
-            If strInBookmark <> edSerie.Text Then edSerie.Text = strInBookmark
+            strSerie = CLN__STD.TestSerieMaxLen(edSerie.Text, False)
+            If strSerie <> edSerie.Text Then edSerie.Text = strSerie
             If edSerie.Text = "" Then edSerie.Text = "*" Else edSerie.Text = UCase(edSerie.Text)
 
         Catch ex As Exception
